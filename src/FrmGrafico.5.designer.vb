@@ -1,0 +1,50 @@
+Partial Class FrmGrafico
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SegmentoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EllisseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurvaParametricaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ParabolaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IperboleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Iperbole1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Iperbole2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PulsFPrimo As System.Windows.Forms.Button
+    Friend WithEvents PulsFSecondo As System.Windows.Forms.Button
+    Friend WithEvents Parabola1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Parabola2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Ellisse1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents PulsZoomMeno As System.Windows.Forms.Button
+    Friend WithEvents PulsZoomPiù As System.Windows.Forms.Button
+    Friend WithEvents VettoreToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CampoVettorialeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GraficoDiFunzioneToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RettamqToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents CopiaFunzioneContextMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabulaFunzioneContextMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ColoreContextMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RossoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BluToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BluchiaroToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VerdeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GialloToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ArancioToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NeroToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViolaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PoligonoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TriangoloToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PoliRegToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents QuadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripDropDownButton2 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents VideoToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MarroneToolStripMenuItem As ToolStripMenuItem
+End Class

@@ -1,0 +1,49 @@
+Partial Class FrmGrafico
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CurvaIntegraleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VetproiezToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents VetQToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripDropDownButton3 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents TabulaFunzioneToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabellaOrbita1DToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OrbitaDiscreta1DToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabulaDerivataToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OrbitaDiscreta2DToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabellaOrbita2DToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DiagrammaDelleOrbiteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LabelElaborazioneInCorso As System.Windows.Forms.Label
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents PulsCreaMiniatura As System.Windows.Forms.Button
+    Friend WithEvents GraficoSuccessioneToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents IntornoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SommeParzialiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TabellaSommeParzialiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CentroPuntoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CurvaPolareToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GrigioToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DiagrammaDelleOrbiteX0ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator23 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PlurirettangoloToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator24 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TabellaSommeRiemannToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PulsSet As System.Windows.Forms.Button
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents DomandeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SplineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SemipianoMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GraficoDispersioneToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator26 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CurvaRegresToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class
