@@ -234,7 +234,7 @@ Public Class FrmExcapingSet
             Do While yy1 + j * dy <= yy2 And continua
                 ' Without this the Escape key and repaints would not be processed until the whole
                 ' grid was done.
-                DoEvents()
+                Application.DoEvents()
                 ' The check runs before test(), and continua is only re-read when the inner loop
                 ' restarts. So the count can pass 15000 by a point or two.
                 If contatore_tracciati > 15000 Then

@@ -165,7 +165,7 @@ Public Class FrmFunzIntegrale
                 With FrmGrafico
                     listpunti = ""
                     For x = 0 To n
-                        listpunti = listpunti + FrmGraficoDispersione.DataGridView1.Item(0, x).Value + "|" + FrmGraficoDispersione.DataGridView1.Item(1, x).Value + ";"
+                        listpunti = listpunti + FrmGraficoDispersione.DataGridView1.Item(0, CInt(x)).Value + "|" + FrmGraficoDispersione.DataGridView1.Item(1, CInt(x)).Value + ";"
                     Next
                     .ListBoxOggetti.Items.Add("GRAFICO A DISPERSIONE [integrale(" + funz + "; " + TextBox_t1.Text + "; t) + c con " + TextBox_t1.Text + " ≤ t ≤ " + TextBox_t2.Text + " e c= " + TextBox_c.Text + "]; DATI: ...; PUNTI COLLEGATI")
                     ' The new item's index is taken as cont_grafici before it is incremented
@@ -192,7 +192,7 @@ Public Class FrmFunzIntegrale
                 With FrmGrafico
                     listpunti = ""
                     For x = 0 To n
-                        listpunti = listpunti + FrmGraficoDispersione.DataGridView1.Item(0, x).Value + "|" + FrmGraficoDispersione.DataGridView1.Item(1, x).Value + ";"
+                        listpunti = listpunti + FrmGraficoDispersione.DataGridView1.Item(0, CInt(x)).Value + "|" + FrmGraficoDispersione.DataGridView1.Item(1, CInt(x)).Value + ";"
                     Next
                     .ListBoxOggetti.Items.Add("GRAFICO A DISPERSIONE [integrale(" + funz + "; " + TextBox_t1.Text + "; t) + c con " + TextBox_t1.Text + " ≤ t ≤ " + TextBox_t2.Text + " e c= " + TextBox_c.Text + "]; DATI: ...; PUNTI NON VISUALIZZATI")
                     .ListBoxOggetti.SelectedIndex = MotoreGrafico.cont_grafici
@@ -243,7 +243,7 @@ Public Class FrmFunzIntegrale
                 With FrmGrafico
                     listpunti = ""
                     For x = 0 To n
-                        listpunti = listpunti + FrmSpline.DataGridView1.Item(0, x).Value + "|" + FrmSpline.DataGridView1.Item(1, x).Value + ";"
+                        listpunti = listpunti + FrmSpline.DataGridView1.Item(0, CInt(x)).Value + "|" + FrmSpline.DataGridView1.Item(1, CInt(x)).Value + ";"
                     Next
                     .ListBoxOggetti.Items.Add("SPLINE CUBICA [integrale(" + funz + "; " + TextBox_t1.Text + "; t) + c con " + TextBox_t1.Text + " ≤ t ≤ " + TextBox_t2.Text + " e c= " + TextBox_c.Text + "]; DATI: ...; NODI PICCOLI")
                     .ListBoxOggetti.SelectedIndex = MotoreGrafico.cont_grafici
@@ -255,7 +255,7 @@ Public Class FrmFunzIntegrale
                 With FrmGrafico
                     listpunti = ""
                     For x = 0 To n
-                        listpunti = listpunti + FrmSpline.DataGridView1.Item(0, x).Value + "|" + FrmSpline.DataGridView1.Item(1, x).Value + ";"
+                        listpunti = listpunti + FrmSpline.DataGridView1.Item(0, CInt(x)).Value + "|" + FrmSpline.DataGridView1.Item(1, CInt(x)).Value + ";"
                     Next
                     .ListBoxOggetti.Items.Add("SPLINE CUBICA [integrale(" + funz + "; " + TextBox_t1.Text + "; t) + c con " + TextBox_t1.Text + " ≤ t ≤ " + TextBox_t2.Text + " e c= " + TextBox_c.Text + "]; DATI: ...; NODI NON VISUALIZZATI")
                     .ListBoxOggetti.SelectedIndex = MotoreGrafico.cont_grafici

@@ -8,12 +8,7 @@ Imports System.Drawing.Drawing2D
 ''' base and altezza are the drawing size in pixels and [x1, x2] × [y1, y2] the visible data range;
 ''' every routine maps data to pixels through them.
 ''' </summary>
-Module MotoreGrafico
-    Public base, altezza As Integer
-    Public x1, x2, y1, y2 As Double
-    Public ImBitMap As Bitmap
-    Public Graf As Graphics
-    Public miaPenna1 As Pen
+Partial Module MotoreGrafico
 
     '-------PROCEDURE PER IL DISEGNO-----------------------------------
     Public Sub TracciaCubica(ByVal a As Double, ByVal b As Double, ByVal c As Double, ByVal d As Double, ByVal e1 As Double, ByVal e2 As Double, ByVal colore As Color, ByVal spessore As Integer, ByVal tratteggio As Integer, ByVal raggio As Integer, ByVal rendering As Integer)

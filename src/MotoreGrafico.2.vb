@@ -1,16 +1,7 @@
 Imports System.Drawing.Drawing2D
 Imports System.Drawing.Printing
 
-Module MotoreGrafico
-
-    Public base, altezza As Integer
-    Public NumGradX, NumGradY As Integer
-    Public EtichetteGraduazioni As Integer
-    Public x1, x2, y1, y2 As Double
-    Public ImBitMap As Bitmap
-    Public Graf As Graphics
-    Public miaPenna2, miaPenna3 As Pen
-    Public mioFont, mioFontPiccolo, mioFontGrande, mioFontPiùGrande As Font
+Partial Module MotoreGrafico
 
     Sub TracciaDominioPolare(x1_str As String, x2_str As String, cond1 As String, cond2 As String, colore As Color, rendering As Integer, xpolo As String, ypolo As String)
 

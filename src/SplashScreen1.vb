@@ -14,6 +14,7 @@ Public Class SplashScreen1
     ''' </summary>
     Private Sub SplashScreen1_LostFocus(sender As Object, e As EventArgs) Handles Me.LostFocus
         'Test nuova versione
+        RemoveHandler Me.LostFocus, AddressOf SplashScreen1_LostFocus
         Me.Close()
         ' Skipped when no previous start date is stored and when the last start was on today's
         ' date as given by DateString.
