@@ -390,7 +390,7 @@ Partial Public Class FrmGrafico
 
                 ' "000000" pads to six digits: 42 gives Im000042.png. The .txt written next uses
                 ' the same number, which pairs each image with its caption list.
-                PictureBox1.Image.Save(CartellaMiniature + "\Im" + Format(NumeroProgressivoMiniature, "000000") + ".png", Imaging.ImageFormat.Png)
+                PictureBox1.Image.Save(Replace(CartellaMiniature + "\Im" + Format(NumeroProgressivoMiniature, "000000") + ".png", "\", IO.Path.DirectorySeparatorChar), Imaging.ImageFormat.Png)
 
 
                 ' False overwrites any file with the same name instead of appending to it.

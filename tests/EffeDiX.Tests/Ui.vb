@@ -8,6 +8,7 @@ Imports System.Threading
 ''' </summary>
 Public Module Ui
     Private porta As Control
+    Private cultura As Globalization.CultureInfo
     Public Messaggi As New List(Of String)
     ''' <summary>The answer given to the next message boxes.</summary>
     Public Risposta As DialogResult = DialogResult.OK
@@ -29,6 +30,7 @@ Public Module Ui
                                     AddHandler chiudi.Tick, AddressOf ChiudiMessaggi
                                     chiudi.Start()
                                     F.FrmGrafico.Show()
+                                    cultura = Thread.CurrentThread.CurrentCulture
                                     pronto.Set()
                                     Application.Run()
                                 End Sub)
@@ -40,6 +42,9 @@ Public Module Ui
         Dim errore As Exception = Nothing
         porta.Invoke(Sub()
                          Try
+                             ' Invoke runs the body under the calling thread's culture; the program
+                             ' runs under the one that its main form's Load chose.
+                             Thread.CurrentThread.CurrentCulture = cultura
                              Messaggi.Clear()
                              Risposta = DialogResult.OK
                              azione()
@@ -77,14 +82,17 @@ Public Module Ui
         Loop
     End Sub
 
-    ''' <summary>Counts the pixels of the given colour in the plot's bitmap inside a rectangle.</summary>
+    ''' <summary>Counts the pixels of the given colour (give or take the anti-aliasing) in the plot's
+    ''' bitmap inside a rectangle.</summary>
     Public Function Pixel(colore As Color, Optional zona As Rectangle = Nothing) As Integer
         Dim bmp = ImBitMap
         If zona.IsEmpty Then zona = New Rectangle(0, 0, bmp.Width, bmp.Height)
+        zona.Intersect(New Rectangle(0, 0, bmp.Width, bmp.Height))
         Dim n = 0
         For x = zona.Left To zona.Right - 1
             For y = zona.Top To zona.Bottom - 1
-                If bmp.GetPixel(x, y).ToArgb() = colore.ToArgb() Then n += 1
+                Dim c = bmp.GetPixel(x, y)
+                If Math.Abs(CInt(c.R) - colore.R) + Math.Abs(CInt(c.G) - colore.G) + Math.Abs(CInt(c.B) - colore.B) < 60 Then n += 1
             Next
         Next
         Return n
