@@ -193,7 +193,7 @@ Public Class FrmEllisse2
         ' Angolo teta
 
 
-        If Abs(bb) > Abs(aa) Then
+        If Abs(bb) >= Abs(aa) Then
             ' This uses the row entry of larger size as divisor, to avoid dividing by a near-zero
             ' value.
             beta = 1

@@ -82,21 +82,35 @@ Public Module Ui
         Loop
     End Sub
 
-    ''' <summary>Counts the pixels of the given colour (give or take the anti-aliasing) in the plot's
-    ''' bitmap inside a rectangle.</summary>
+    ''' <summary>Counts the pixels in a rectangle of the plot's bitmap that show the colour, alone or
+    ''' blended at least half with the white background (thin lines are anti-aliased).</summary>
     Public Function Pixel(colore As Color, Optional zona As Rectangle = Nothing) As Integer
         Dim bmp = ImBitMap
         If zona.IsEmpty Then zona = New Rectangle(0, 0, bmp.Width, bmp.Height)
         zona.Intersect(New Rectangle(0, 0, bmp.Width, bmp.Height))
+        Dim k = {255 - CInt(colore.R), 255 - CInt(colore.G), 255 - CInt(colore.B)}
         Dim n = 0
         For x = zona.Left To zona.Right - 1
             For y = zona.Top To zona.Bottom - 1
                 Dim c = bmp.GetPixel(x, y)
-                If Math.Abs(CInt(c.R) - colore.R) + Math.Abs(CInt(c.G) - colore.G) + Math.Abs(CInt(c.B) - colore.B) < 60 Then n += 1
+                Dim d = {255 - CInt(c.R), 255 - CInt(c.G), 255 - CInt(c.B)}
+                Dim a = (d(0) * k(0) + d(1) * k(1) + d(2) * k(2)) / (k(0) ^ 2 + k(1) ^ 2 + k(2) ^ 2)
+                If a >= 0.5 AndAlso Math.Abs(d(0) - a * k(0)) + Math.Abs(d(1) - a * k(1)) + Math.Abs(d(2) - a * k(2)) < 40 Then n += 1
             Next
         Next
         Return n
     End Function
+
+    ''' <summary>True when the colour is drawn within 3 pixels of the data point (x, y).</summary>
+    Public Function Tracciato(colore As Color, x As Double, y As Double) As Boolean
+        Dim p = Schermo(x, y)
+        Return Pixel(colore, New Rectangle(p.X - 3, p.Y - 3, 7, 7)) > 0
+    End Function
+
+    ''' <summary>A click on a label that works as a link in its dialog.</summary>
+    Public Sub Clic(c As Control)
+        c.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
 
     ''' <summary>Pixel position of the data point (x, y) on the plot, as the engine maps it.</summary>
     Public Function Schermo(x As Double, y As Double) As Point
