@@ -138,7 +138,7 @@ NonAccessibile:
     For Each TooStripMenuItem As ToolStripItem In ContextMenuStrip16.Items
       ' Every item gets the same icon, read from finestre.png in the startup folder each time the
       ' menu opens. That file must be present there.
-      TooStripMenuItem.Image = Image.FromFile(Param & "\finestre.png")
+      TooStripMenuItem.Image = Image.FromFile(Replace(Param & "\finestre.png", "\", IO.Path.DirectorySeparatorChar))
     Next
   End Sub
 

@@ -339,7 +339,7 @@ Partial Public Class FrmGrafico
         file_progressivo = ""
         ' Only the name of the last .png returned is kept; if it does not match Im######.png,
         ' numbering restarts from 0.
-        For Each ele As String In Directory.GetFiles(CartellaMiniature)
+        For Each ele As String In Directory.GetFiles(CartellaMiniature).OrderBy(Function(s) s)
             FileMiniature = New FileInfo(ele)
             If FileMiniature.Extension = ".png" Then
                 file_progressivo = FileMiniature.Name

@@ -267,11 +267,11 @@ Partial Public Class FrmGrafico
 
     ''' <summary>
     ''' Names are copied first because closing a form removes it from OpenForms, which would shift
-    ''' the indices during the second loop. The array holds indices 0 to 50.
+    ''' the indices during the second loop.
     ''' </summary>
     Private Sub ChiudiTutteLeFinestre()
         Dim Nome As String, i As Integer
-        Dim Contenitore(50) As String
+        Dim Contenitore(My.Application.OpenForms.Count) As String
 
 
         Dim n_form As Integer = My.Application.OpenForms.Count

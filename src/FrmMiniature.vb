@@ -53,7 +53,7 @@ Public Class FrmMiniature
             Exit Sub
         End If
 
-        For Each File In Directory.GetFiles(FrmGrafico.CartellaMiniature)
+        For Each File In Directory.GetFiles(FrmGrafico.CartellaMiniature).OrderBy(Function(s) s)
             fle = New FileInfo(File)
             If fle.Extension = ".png" Then
                 PBox1 = New PictureBox

@@ -60,10 +60,10 @@ Public Class FrmParabolaRegressione
 
         'assegnazioni in caso siano state messe o meno le checkbox
 
-        If CheckBox1.Checked = True Then Descriz_PuntiVisual = " PUNTI VISUALIZZATI" : Visualizz = "1" Else : Descriz_PuntiVisual = " PUNTI NON VISUALIZZATI" : Visualizz = "0"
-        If CheckBox2.Checked = True Then Descriz_QuadScarti = "; QUADRATO SCARTI" : VisualizzQuadScarti = "1" Else : Descriz_QuadScarti = "" : VisualizzQuadScarti = "0"
-        If CheckBox3.Checked = True Then Descriz_Scarti = "; SCARTI" : VisualizzScarti = "1" Else : Descriz_Scarti = "" : VisualizzScarti = "0"
-        If CheckBox4.Checked = True Then Descriz_Baric = "; BARICENTRO" : Visualizza_PuntiBaric = "1" Else : Descriz_Baric = "" : Visualizza_PuntiBaric = "0"
+        If CheckBox1.Checked = True Then Descriz_PuntiVisual = " PUNTI VISUALIZZATI" : Visualizz = "1" Else Descriz_PuntiVisual = " PUNTI NON VISUALIZZATI" : Visualizz = "0"
+        If CheckBox2.Checked = True Then Descriz_QuadScarti = "; QUADRATO SCARTI" : VisualizzQuadScarti = "1" Else Descriz_QuadScarti = "" : VisualizzQuadScarti = "0"
+        If CheckBox3.Checked = True Then Descriz_Scarti = "; SCARTI" : VisualizzScarti = "1" Else Descriz_Scarti = "" : VisualizzScarti = "0"
+        If CheckBox4.Checked = True Then Descriz_Baric = "; BARICENTRO" : Visualizza_PuntiBaric = "1" Else Descriz_Baric = "" : Visualizza_PuntiBaric = "0"
 
         'calcolo a, b, c dell'equazione
         Dim somma_x2 As Double = n - 1

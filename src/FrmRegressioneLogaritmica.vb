@@ -131,10 +131,10 @@ Public Class FrmRegressioneLogaritmica
         End If
         'Costruzione e visualizzazione dell'equazione---
         eq = coeffA & TermineMonomiale("ln(x)", coeffB, False)
-        If CDbl(coeffB) > 0 Then
+        If coeffA = "0" And CDbl(coeffB) > 0 Then
             eq = Replace(eq, "0+", "") 'Non interessa la parte vuota che appare quando b>0
         End If
-        If CDbl(coeffB) < 0 Then
+        If coeffA = "0" And CDbl(coeffB) < 0 Then
             eq = Replace(eq, "0-", "-") 'Non interessa la parte vuota che appare quando b<0
         End If
         ' The centroid is (Σx/N; Σy/N) using the raw x values, not their logarithms.

@@ -405,17 +405,17 @@ Partial Module MotoreGrafico
         riga1(1) = 2 * (h(0) + h(1))
         riga2(1) = 6 * (w(1) - w(0))
 
-        For i = 2 To lunghezzadati - 1
+        For i = 2 To lunghezzadati - 2
             riga1(i) = 2 * (h(i) + h(i - 1)) - (h(i - 1) ^ 2) / riga1(i - 1)
             riga2(i) = 6 * (w(i) - w(i - 1)) - h(i - 1) * riga2(i - 1) / riga1(i - 1)
         Next i
 
-        m(lunghezzadati) = 0
+        m(lunghezzadati - 1) = 0
 
         m(0) = 0
         ' Back substitution from the last row down; m(0) stays 0, so the curve has no curvature at
         ' the first point.
-        For i = lunghezzadati - 1 To 1 Step -1
+        For i = lunghezzadati - 2 To 1 Step -1
             m(i) = (riga2(i) - h(i) * m(i + 1)) / riga1(i)
         Next i
 

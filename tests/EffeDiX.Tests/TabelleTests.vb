@@ -27,6 +27,19 @@ Public Class TabelleTests
         Return Pixel(colore, New Rectangle(p.X - 4, p.Y - 4, 9, 9))
     End Function
 
+    ''' <summary>Esegui, then the default colour and point radius back for the tests that follow: the
+    ''' points that a double click adds are selected, and their colour and radius become the current ones.</summary>
+    Private Shared Sub EseguiERipristina(azione As Action)
+        Esegui(Sub()
+                   Try
+                       azione()
+                   Finally
+                       F.FrmGrafico.BluToolStripMenuItem.PerformClick()
+                       F.FrmImpostazioni.RadioButton4.Checked = True
+                   End Try
+               End Sub)
+    End Sub
+
     Private Shared Sub DefinisciFunzione(funzione As String)
         F.FrmGrafico.PulsDefFunz.PerformClick()
         F.FrmDefFunz.TextBoxInput.Text = funzione
@@ -99,7 +112,7 @@ Public Class TabelleTests
     ''' <summary>Job 26.</summary>
     <Fact>
     Public Sub TabulaFunzioneDerivataEDerivataSeconda()
-        Esegui(Sub()
+        EseguiERipristina(Sub()
                    Nuovo()
                    DefinisciFunzione("x^2")
                    ' Tabella x, f(x) from the list's context menu, prefilled from the selection.
@@ -179,7 +192,7 @@ Public Class TabelleTests
     ''' <summary>Job 27.</summary>
     <Fact>
     Public Sub TabulaCurvaParametricaSommeParzialiESommeDiRiemann()
-        Esegui(Sub()
+        EseguiERipristina(Sub()
                    Nuovo()
                    ' x = t^2, y = 2t for t from 0 to 2.
                    F.FrmGrafico.TabellaCurvaParametricaToolStripMenuItem.PerformClick()
@@ -250,7 +263,7 @@ Public Class TabelleTests
     ''' <summary>Job 28.</summary>
     <Fact>
     Public Sub TabulaSoluzioniEquazioniDifferenziali()
-        Esegui(Sub()
+        EseguiERipristina(Sub()
                    Nuovo()
                    ' y' = y, y(0) = 1: y = e^x.
                    F.FrmGrafico.EquazioneDifferenzialeDelPrimoOrdineToolStripMenuItem.PerformClick()
@@ -343,7 +356,7 @@ Public Class TabelleTests
     ''' <summary>Job 29.</summary>
     <Fact>
     Public Sub TabulaOrbiteDiscrete()
-        Esegui(Sub()
+        EseguiERipristina(Sub()
                    Nuovo()
                    ' f(x) = 1-x from x0 = 0,3: 0,3; 0,7; 0,3; 0,7.
                    F.FrmGrafico.OrbitaDiscreta1DToolStripMenuItem.PerformClick()

@@ -67,8 +67,19 @@ Public Module Ui
         Next
     End Sub
 
-    ''' <summary>File ▸ Nuovo on a saved drawing: an empty list and the plane [-4, 4]².</summary>
+    ''' <summary>File ▸ Nuovo on a saved drawing: an empty list and the plane [-4, 4]², drawn in the
+    ''' default style (the style is the program's, not the drawing's, and selecting an object of
+    ''' another test takes on its colour and point size).</summary>
     Public Sub Nuovo()
+        With F.FrmImpostazioni
+            colore_grafico = Color.DarkBlue
+            .PictureBox1.BackColor = colore_grafico
+            .TrackBar1.Value = 1
+            .CheckBoxTratteggio.Checked = False
+            .CheckBoxPuntiVisibili.Checked = False
+            .CheckBoxRendering.Checked = False
+            .RadioButton4.Checked = True
+        End With
         F.FrmGrafico.FileFDXSalvato = True
         F.FrmGrafico.NuovoToolStripMenuItem.PerformClick()
     End Sub
