@@ -239,8 +239,6 @@ Public Class AlgebraCampiTests
                    F.FrmRotore.PulsOk.PerformClick()
                    Assert.Equal({"Valore non definito"}, Messaggi.ToArray())
                    Assert.Equal(8, g.ListBoxOggetti.Items.Count)
-                   ' The region search left points of radius 1 for every later object; back to 5.
-                   F.FrmImpostazioni.RadioButton4.Checked = True
                End Sub)
     End Sub
 
@@ -287,8 +285,6 @@ Public Class AlgebraCampiTests
                    Clic(d.Label11)
                    Assert.Single(Messaggi)
                    Assert.Contains("isometria diretta", Messaggi(0))
-                   ' The dialog set points of radius 3 for every later object; back to 5.
-                   F.FrmImpostazioni.RadioButton4.Checked = True
                End Sub)
         IO.File.Delete(file)
     End Sub

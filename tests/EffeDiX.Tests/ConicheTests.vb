@@ -1,22 +1,13 @@
 ''' <summary>Jobs 15–19: circles, ellipses, parabolas, hyperbolas and the conic through 5 points.</summary>
 Public Class ConicheTests
 
-    ''' <summary>Traccia, then some pixels of the object's line at each data point.</summary>
+    ''' <summary>Traccia, then the object's line at each data point.</summary>
     Private Shared Sub TracciaPassaPer(ParamArray punti As Double())
         F.FrmGrafico.PulsTracciaSel.PerformClick()
         For i = 0 To punti.Length - 1 Step 2
-            Dim p = Schermo(punti(i), punti(i + 1))
-            Assert.True(Tratto(New Rectangle(p.X - 3, p.Y - 3, 7, 7)) > 0, $"({punti(i)}; {punti(i + 1)})")
+            Assert.True(Tracciato(colore_grafico, punti(i), punti(i + 1)), $"({punti(i)}; {punti(i + 1)})")
         Next
     End Sub
-
-    ''' <summary>Pixels of the object's colour, or of its lighter shades on white: a thin line is
-    ''' anti-aliased, and circles and ellipses are outlined at alpha 200.</summary>
-    Private Shared Function Tratto(zona As Rectangle) As Integer
-        Dim c = colore_grafico
-        Return {255, 205, 160, 115}.Sum(Function(a) Pixel(Color.FromArgb(255 - (255 - c.R) * a \ 255,
-            255 - (255 - c.G) * a \ 255, 255 - (255 - c.B) * a \ 255), zona))
-    End Function
 
     Private Shared Function Riga(colonna As Integer) As Object
         With F.FrmGrafico

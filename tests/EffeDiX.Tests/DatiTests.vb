@@ -27,18 +27,14 @@ Public Class DatiTests
                    Dim colore = colore_grafico
                    Assert.Equal(0, Pixel(colore))
                    g.PulsTracciaSel.PerformClick()
-                   Assert.True(Disegnato(colore, -2, 1))
-                   Assert.True(Disegnato(colore, 0, -1))
-                   Assert.True(Disegnato(colore, 1.5, 2))
+                   Assert.True(Tracciato(colore, -2, 1))
+                   Assert.True(Tracciato(colore, 0, -1))
+                   Assert.True(Tracciato(colore, 1.5, 2))
                    ' Not joined: nothing half-way between two points.
-                   Assert.False(Disegnato(colore, -1, 0))
+                   Assert.False(Tracciato(colore, -1, 0))
 
                    ' A double click on a row of the table draws that point at once.
-                   With F.FrmGraficoDispersione.DataGridView1
-                       .CurrentCell = .Item(0, 1)
-                       GetType(DataGridView).GetMethod("OnCellMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-                           Invoke(F.FrmGraficoDispersione.DataGridView1, {New DataGridViewCellMouseEventArgs(0, 1, 5, 5, New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))})
-                   End With
+                   DoppioClic(F.FrmGraficoDispersione.DataGridView1, 1)
                    Assert.Equal("PUNTO (0; -1)", g.ListBoxOggetti.Items(1).ToString())
                    Assert.Equal("PUNTO", g.DataGridOggetti.Item(7, 1).Value)
                    Assert.Equal(1, g.DataGridOggetti.Item(1, 1).Value)
@@ -68,7 +64,7 @@ Public Class DatiTests
                    Assert.Equal("1+x+x^2 CON x IN (-INF; +INF)", g.ListBoxOggetti.Items(0).ToString())
                    Dim colore = colore_grafico
                    g.PulsTracciaSel.PerformClick()
-                   Assert.True(Disegnato(colore, -1.5, 1.75))
+                   Assert.True(Tracciato(colore, -1.5, 1.75))
 
                    ' With that GRAF selected, "una funzione" is pre-filled with it. The nodes of x^3
                    ' in 4 equidistant points of [0; 3] give back x^3.
@@ -88,9 +84,9 @@ Public Class DatiTests
                    Assert.Empty(Messaggi)
                    Assert.Equal("GRAF", g.DataGridOggetti.Item(7, 1).Value)
                    Assert.Equal("x^3 CON x IN (-INF; +INF)", g.ListBoxOggetti.Items(1).ToString())
-                   Assert.False(Disegnato(colore, 1.5, 3.375))
+                   Assert.False(Tracciato(colore, 1.5, 3.375))
                    g.PulsTracciaSel.PerformClick()
-                   Assert.True(Disegnato(colore, 1.5, 3.375))
+                   Assert.True(Tracciato(colore, 1.5, 3.375))
 
                    ' Natural cubic spline through four nodes, on an empty plane.
                    Nuovo()
@@ -109,11 +105,11 @@ Public Class DatiTests
                    ' and (2; 0,5), between the nodes, which are marked in red.
                    Assert.Equal(0, Pixel(colore))
                    g.PulsTracciaSel.PerformClick()
-                   Assert.True(Disegnato(colore, -2, 1.5))
-                   Assert.True(Disegnato(colore, 0, 1))
-                   Assert.True(Disegnato(colore, 2, 0.5))
-                   Assert.True(Disegnato(Color.Red, -1, 2))
-                   Assert.True(Disegnato(Color.Red, 3, 2))
+                   Assert.True(Tracciato(colore, -2, 1.5))
+                   Assert.True(Tracciato(colore, 0, 1))
+                   Assert.True(Tracciato(colore, 2, 0.5))
+                   Assert.True(Tracciato(Color.Red, -1, 2))
+                   Assert.True(Tracciato(Color.Red, 3, 2))
 
                    ' Two pairs are too few for a spline.
                    With F.FrmSpline
@@ -140,11 +136,11 @@ Public Class DatiTests
         Dim colore = colore_grafico
         Assert.Equal(0, Pixel(colore))
         F.FrmGrafico.PulsTracciaSel.PerformClick()
-        Assert.True(Disegnato(colore, x, y), tipo & " curva")
+        Assert.True(Tracciato(colore, x, y), tipo & " curva")
         ' The data points inside the plane are shown in red.
         For i = 0 To coppie.Length - 1 Step 2
             Dim px = CDbl(coppie(i)), py = CDbl(coppie(i + 1))
-            If Math.Abs(px) < 4 AndAlso Math.Abs(py) < 4 Then Assert.True(Disegnato(Color.Red, px, py), tipo & " punti")
+            If Math.Abs(px) < 4 AndAlso Math.Abs(py) < 4 Then Assert.True(Tracciato(Color.Red, px, py), tipo & " punti")
         Next
     End Sub
 

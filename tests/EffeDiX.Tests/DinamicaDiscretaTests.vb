@@ -153,8 +153,6 @@ Public Class DinamicaDiscretaTests
                    g.PulsTracciaSel.PerformClick()
                    Assert.True(Tracciato(colore_grafico, 0.5, -0.5))
                    Assert.False(Tracciato(colore_grafico, 1, 0))
-                   ' The search left points of radius 1 for every later object; back to 5.
-                   F.FrmImpostazioni.RadioButton4.Checked = True
                End Sub)
     End Sub
 
@@ -205,7 +203,6 @@ Public Class DinamicaDiscretaTests
                    F.FrmFilledJulia.PulsOk.PerformClick()
                    Assert.Single(Messaggi)
                    Assert.Equal(3, g.ListBoxOggetti.Items.Count)
-                   F.FrmImpostazioni.RadioButton4.Checked = True
                End Sub)
     End Sub
 End Class

@@ -6,9 +6,7 @@ Public Class EquazioniTests
         Esegui(Sub()
                    Nuovo()
                    Dim g = F.FrmGrafico
-                   g.PulsDefFunz.PerformClick()
-                   F.FrmDefFunz.TextBoxInput.Text = "x^2-2"
-                   F.FrmDefFunz.PulsOk.PerformClick()
+                   DefinisciFunzione("x^2-2")
                    ' f comes from the selected graph; bisection on [0; 2] gives √2.
                    g.ZeriDiUnaFunzioneToolStripMenuItem.PerformClick()
                    With F.FrmRisolviEquazione
@@ -63,9 +61,7 @@ Public Class EquazioniTests
                        Assert.Equal(0, g.ListBoxOggetti.Items.Count)
 
                        ' A double click on a solution draws it at once; the link lists the region.
-                       .DataGridView1.CurrentCell = .DataGridView1.Item(0, 1)
-                       .DataGridView1.GetType().GetMethod("OnCellMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(.DataGridView1,
-                           {New DataGridViewCellMouseEventArgs(0, 1, 5, 5, New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))})
+                       DoppioClic(.DataGridView1, 1)
                        Clic(.Label14)
                    End With
                    Assert.Equal(2, g.ListBoxOggetti.Items.Count)

@@ -1,19 +1,7 @@
 Imports System.IO
-Imports System.Reflection
 
 ''' <summary>Jobs 53–60: new drawing, .fdx files, picture, thumbnails, history, windows, exit.</summary>
 Public Class FileTests
-
-    Private Shared Sub Evento(controllo As Control, metodo As String, argomenti As EventArgs)
-        controllo.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(controllo, {argomenti})
-    End Sub
-
-    Private Shared Sub DefFunz(testo As String)
-        F.FrmGrafico.PulsDefFunz.PerformClick()
-        F.FrmDefFunz.TextBoxInput.Text = testo
-        F.FrmDefFunz.PulsOk.PerformClick()
-        F.FrmGrafico.PulsTracciaSel.PerformClick()
-    End Sub
 
     ''' <summary>A file name in a folder of the tests' own.</summary>
     Private Shared Function FileProva(nome As String) As String
@@ -38,7 +26,7 @@ Public Class FileTests
     Public Sub IniziaUnNuovoDisegno()
         Esegui(Sub()
                    Nuovo()
-                   DefFunz("x^2")
+                   DefinisciFunzione("x^2", traccia:=True)
                    F.FrmGrafico.PulsTraslDx.PerformClick()
                    ' Cancel keeps the drawing.
                    Risposta = DialogResult.Cancel
@@ -54,9 +42,9 @@ Public Class FileTests
                    ' "Nuovo" on a drawing with a file name, answering Yes: saved there, then
                    ' emptied, plane [-4; 4]².
                    Dim nome = FileProva("nuovo.fdx")
-                   DefFunz("x^2")
+                   DefinisciFunzione("x^2", traccia:=True)
                    F.FrmGrafico.Salva(nome)
-                   DefFunz("x+1")
+                   DefinisciFunzione("x+1", traccia:=True)
                    Risposta = DialogResult.Yes
                    F.FrmGrafico.NuovoToolStripMenuItem.PerformClick()
                    Assert.Equal("#2", File.ReadAllLines(nome)(2))
@@ -75,7 +63,7 @@ Public Class FileTests
     Public Sub ApreUnFileFdx()
         Esegui(Sub()
                    Nuovo()
-                   DefFunz("x^2-1")
+                   DefinisciFunzione("x^2-1", traccia:=True)
                    F.FrmGrafico.PulsTraslDx.PerformClick()
                    Dim nome = FileProva("apri.fdx")
                    F.FrmGrafico.Salva(nome)
@@ -95,8 +83,7 @@ Public Class FileTests
                    Assert.StartsWith("EffeDiX 9 - ", F.FrmGrafico.Text)
                    Assert.EndsWith("apri.fdx", F.FrmGrafico.Text)
                    Assert.True(F.FrmGrafico.FileFDXSalvato)
-                   Dim p = Schermo(0, -1)
-                   Assert.True(Pixel(colore_grafico, New Rectangle(p.X - 3, p.Y - 3, 7, 7)) > 0)
+                   Assert.True(Tracciato(colore_grafico, 0, -1))
                    ' File ▸ Apri: the routine that the dialog's file goes to; a file of another
                    ' version is refused and leaves an empty drawing.
                    Dim vecchio = FileProva("vecchio.fdx")
@@ -124,7 +111,7 @@ Public Class FileTests
     Public Sub SalvaUnFileFdx()
         Esegui(Sub()
                    Nuovo()
-                   DefFunz("x^2-1")
+                   DefinisciFunzione("x^2-1", traccia:=True)
                    F.FrmGrafico.PulsTraslDx.PerformClick()
                    ' File ▸ Salva con nome: the routine that the dialog's file goes to.
                    Dim nome = FileProva("salva.fdx")
@@ -140,7 +127,7 @@ Public Class FileTests
                                  "<Inizio DatiPiano>", "-3@ 5@ 8@ -4@ 4@ 8@ 0@ 2@ x@ y@ ", "<Fine DatiPiano>"}, righe.Skip(4))
                    Assert.EndsWith("salva.fdx", F.FrmGrafico.Text)
                    ' File ▸ Salva, once the drawing has a name, writes there without asking.
-                   DefFunz("x+1")
+                   DefinisciFunzione("x+1", traccia:=True)
                    Assert.False(F.FrmGrafico.FileFDXSalvato)
                    F.FrmGrafico.SalvaToolStripMenuItem.PerformClick()
                    Assert.Equal("#2", File.ReadAllLines(nome)(2))
@@ -157,7 +144,7 @@ Public Class FileTests
     Public Sub CopiaLImmagine()
         Esegui(Sub()
                    Nuovo()
-                   DefFunz("x^2-1")
+                   DefinisciFunzione("x^2-1", traccia:=True)
                    Clipboard.Clear()
                    Assert.False(Clipboard.ContainsData(DataFormats.Dib))
                    F.FrmGrafico.PulsCopia.PerformClick()
@@ -175,8 +162,8 @@ Public Class FileTests
                    ' Nothing drawn: no thumbnail.
                    F.FrmGrafico.PulsCreaMiniatura.PerformClick()
                    Assert.Equal(n, png())
-                   DefFunz("x^2")
-                   DefFunz("SIN(x)")
+                   DefinisciFunzione("x^2", traccia:=True)
+                   DefinisciFunzione("SIN(x)", traccia:=True)
                    F.FrmGrafico.PulsCreaMiniatura.PerformClick()
                    F.FrmGrafico.PulsCreaMiniatura.PerformClick()
                    Assert.Equal(n + 2, png())
@@ -235,8 +222,8 @@ Public Class FileTests
                    Risposta = DialogResult.Yes
                    F.FrmGrafico.CancellaCronologiaToolStripMenuItem.PerformClick()
                    Assert.Equal(0, c.ListBoxCronologia.Items.Count)
-                   DefFunz("x^2")
-                   DefFunz("SIN(x)")
+                   DefinisciFunzione("x^2", traccia:=True)
+                   DefinisciFunzione("SIN(x)", traccia:=True)
                    F.FrmGrafico.PulsCronologia.PerformClick()
                    Assert.True(c.Visible)
                    Assert.Equal(2, c.num_oggetti)
@@ -305,7 +292,7 @@ Public Class FileTests
     Public Sub EsceDalProgramma()
         Esegui(Sub()
                    Nuovo()
-                   DefFunz("x^2")
+                   DefinisciFunzione("x^2", traccia:=True)
                    For Each dato In {"cronologia9.txt", "EffeDiX9.dat", "FileRecenti9.dat"}
                        If File.Exists(Dati(dato)) Then File.Delete(Dati(dato))
                    Next
@@ -321,7 +308,7 @@ Public Class FileTests
                    ' subscriber, after the program's, cancels the close so the shared window stays.
                    Dim nome = FileProva("esci.fdx")
                    F.FrmGrafico.Salva(nome)
-                   DefFunz("SIN(x)")
+                   DefinisciFunzione("SIN(x)", traccia:=True)
                    Dim resta As FormClosingEventHandler = Sub(s, e) e.Cancel = True
                    AddHandler F.FrmGrafico.FormClosing, resta
                    Try

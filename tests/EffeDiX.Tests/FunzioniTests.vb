@@ -18,9 +18,8 @@ Public Class FunzioniTests
                    Assert.False(Tracciato(colore, 0, -1) OrElse Tracciato(colore, 2, 3))
                    F.FrmGrafico.PulsTracciaSel.PerformClick()
                    ' The parabola passes through (0; -1) and (2; 3).
-                   For Each p In {Schermo(0, -1), Schermo(2, 3)}
-                       Assert.True(Pixel(colore, New Rectangle(p.X - 3, p.Y - 3, 7, 7)) > 0)
-                   Next
+                   Assert.True(Tracciato(colore, 0, -1))
+                   Assert.True(Tracciato(colore, 2, 3))
                    F.FrmDefFunz.TextBoxInput.Text = "x^"
                    F.FrmDefFunz.PulsOk.PerformClick()
                    Assert.Contains("Errore di sintassi", Messaggi(0))
@@ -68,9 +67,7 @@ Public Class FunzioniTests
     Public Sub TracciaDerivataPrimaESeconda()
         Esegui(Sub()
                    Nuovo()
-                   F.FrmGrafico.PulsDefFunz.PerformClick()
-                   F.FrmDefFunz.TextBoxInput.Text = "x^3/3"
-                   F.FrmDefFunz.PulsOk.PerformClick()
+                   DefinisciFunzione("x^3/3")
                    Dim g = F.FrmGrafico
                    g.PulsFPrimo.PerformClick()
                    Assert.Equal(2, g.ListBoxOggetti.Items.Count)

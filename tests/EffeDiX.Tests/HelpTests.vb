@@ -67,7 +67,7 @@ Public Class HelpTests
                        Assert.InRange(s.Left + s.Width / 2 - (g.Left + g.Width / 2), -1, 1)
                        Assert.InRange(s.Top + s.Height / 2 - (g.Top + g.Height / 2), -1, 1)
                        ' A click closes it.
-                       GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {EventArgs.Empty})
+                       Clic(s)
                        Assert.False(s.Visible)
                        Attendi(0.2)
                    Finally

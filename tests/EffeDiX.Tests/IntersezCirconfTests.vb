@@ -35,8 +35,7 @@ Public Class IntersezCirconfTests
                    ' Traccia draws the selected point (3; 4).
                    Assert.Equal(2, g.ListBoxOggetti.SelectedIndex)
                    g.PulsTracciaSel.PerformClick()
-                   Dim p = Schermo(3, 4)
-                   Assert.True(Pixel(colore_grafico, New Rectangle(p.X - 3, p.Y - 3, 7, 7)) > 0)
+                   Assert.True(Tracciato(colore_grafico, 3, 4))
 
                    ' y = 10 misses the circle: a message and no point.
                    d.TextBoxF.Text = "10"

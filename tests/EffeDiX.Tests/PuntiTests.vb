@@ -1,23 +1,11 @@
 ''' <summary>Jobs 6–10: points, intersections, extrema, neighbourhoods and measurements.</summary>
 Public Class PuntiTests
 
-    ''' <summary>Some pixels of the colour around the data point (x, y).</summary>
-    Private Shared Function Vicino(colore As Color, x As Double, y As Double) As Integer
-        Dim p = Schermo(x, y)
-        Return Pixel(colore, New Rectangle(p.X - 3, p.Y - 3, 7, 7))
-    End Function
-
-    Private Shared Sub Funzione(espressione As String)
-        F.FrmGrafico.PulsDefFunz.PerformClick()
-        F.FrmDefFunz.TextBoxInput.Text = espressione
-        F.FrmDefFunz.PulsOk.PerformClick()
-    End Sub
-
     <Fact>
     Public Sub PosizionaUnPunto()
         Esegui(Sub()
                    Nuovo()
-                   Funzione("x^2-1")
+                   DefinisciFunzione("x^2-1")
                    F.FrmGrafico.PuntoxyToolStripMenuItem.PerformClick()
                    With F.FrmDefPunto
                        Assert.Equal("f(x) = x^2-1", .TextBoxFunzSel.Text)
@@ -32,9 +20,9 @@ Public Class PuntiTests
                    Assert.Equal("PUNTO", F.FrmGrafico.DataGridOggetti.Item(7, 1).Value)
                    Assert.Equal(0, F.FrmGrafico.DataGridOggetti.Item(1, 1).Value)
                    Dim colore = colore_grafico
-                   Assert.Equal(0, Vicino(colore, 2, 3))
+                   Assert.False(Tracciato(colore, 2, 3))
                    F.FrmGrafico.PulsTracciaSel.PerformClick()
-                   Assert.True(Vicino(colore, 2, 3) > 0)
+                   Assert.True(Tracciato(colore, 2, 3))
 
                    ' A point of given coordinates, from the PulsPunto pop-up.
                    F.FrmGrafico.ToolStripMenuItemPunto1.PerformClick()
@@ -47,7 +35,7 @@ Public Class PuntiTests
                    Assert.Equal("PUNTO (-1; 2,5)", F.FrmGrafico.ListBoxOggetti.Items(2))
                    Assert.Equal("2,5", F.FrmGrafico.DataGridOggetti.Item(9, 2).Value)
                    F.FrmGrafico.PulsTracciaSel.PerformClick()
-                   Assert.True(Vicino(colore, -1, 2.5) > 0)
+                   Assert.True(Tracciato(colore, -1, 2.5))
 
                    F.FrmDefPunto.TextBoxAscissa.Text = "x"
                    F.FrmDefPunto.OK_Button.PerformClick()
@@ -60,7 +48,7 @@ Public Class PuntiTests
     Public Sub TrovaIlPuntoDiIntersezioneDiDueGrafici()
         Esegui(Sub()
                    Nuovo()
-                   Funzione("x^2")
+                   DefinisciFunzione("x^2")
                    F.FrmGrafico.PuntoIntersezioneToolStripMenuItem.PerformClick()
                    With F.FrmPuntoIntersezione
                        Assert.Equal("x^2", .TextBoxF.Text)
@@ -77,7 +65,7 @@ Public Class PuntiTests
                    Assert.Equal("PUNTO", F.FrmGrafico.DataGridOggetti.Item(7, 1).Value)
                    Dim colore = colore_grafico
                    F.FrmGrafico.PulsTracciaSel.PerformClick()
-                   Assert.True(Vicino(colore, Math.Sqrt(2), 2) > 0)
+                   Assert.True(Tracciato(colore, Math.Sqrt(2), 2))
 
                    ' Newton, from the PulsPunto pop-up, with the coordinate label.
                    F.FrmGrafico.ToolStripMenuItemPunto2.PerformClick()
@@ -107,7 +95,7 @@ Public Class PuntiTests
     Public Sub TrovaMinimoEMassimoRelativo()
         Esegui(Sub()
                    Nuovo()
-                   Funzione("x^2-2*x")
+                   DefinisciFunzione("x^2-2*x")
                    F.FrmGrafico.PuntoDiMinimoToolStripMenuItem.PerformClick()
                    With F.FrmMinimo
                        Assert.Equal("x^2-2*x", .TextBoxF.Text)
@@ -123,7 +111,7 @@ Public Class PuntiTests
                    Assert.Equal("PUNTO", F.FrmGrafico.DataGridOggetti.Item(7, 1).Value)
                    Dim colore = colore_grafico
                    F.FrmGrafico.PulsTracciaSel.PerformClick()
-                   Assert.True(Vicino(colore, 1, 0) > 0)
+                   Assert.True(Tracciato(colore, 1, 0))
 
                    ' The maximum, from the "max" button's pop-up, with the coordinate label.
                    F.FrmGrafico.ToolStripMenuItemMax.PerformClick()
@@ -167,9 +155,9 @@ Public Class PuntiTests
                    Dim colore = colore_grafico
                    F.FrmGrafico.PulsTracciaSel.PerformClick()
                    ' The interval is marked on the x axis from 0,5 to 1,5.
-                   Assert.True(Vicino(colore, 0.75, 0) > 0)
-                   Assert.True(Vicino(colore, 1.25, 0) > 0)
-                   Assert.Equal(0, Vicino(colore, 2, 0))
+                   Assert.True(Tracciato(colore, 0.75, 0))
+                   Assert.True(Tracciato(colore, 1.25, 0))
+                   Assert.False(Tracciato(colore, 2, 0))
 
                    F.FrmIntorno.TextBoxRaggio.Text = "-1"
                    F.FrmIntorno.PulsOk.PerformClick()

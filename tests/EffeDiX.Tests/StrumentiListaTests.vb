@@ -19,24 +19,6 @@ Public Class StrumentiListaTests
         F.FrmDefFunz.PulsDefParametro.PerformClick()
     End Sub
 
-    ''' <summary>Pixels of the given colour within 3 pixels of the data point (x, y).</summary>
-    Private Function Vicino(colore As Color, x As Double, y As Double) As Integer
-        Dim p = Schermo(x, y)
-        Return Pixel(colore, New Rectangle(p.X - 3, p.Y - 3, 7, 7))
-    End Function
-
-    ''' <summary>Defines f through FrmDefFunz ("Def. funzione") and lists it.</summary>
-    Private Sub Funzione(testo As String)
-        F.FrmGrafico.PulsDefFunz.PerformClick()
-        F.FrmDefFunz.TextBoxInput.Text = testo
-        F.FrmDefFunz.PulsOk.PerformClick()
-    End Sub
-
-    ''' <summary>Raises a Control event that has no PerformClick (a label's click, a double-click).</summary>
-    Private Sub Evento(c As Control, metodo As String, e As EventArgs)
-        GetType(Control).GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
-    End Sub
-
     <Fact>
     Public Sub UsaParametriESlider()
         Esegui(Sub()
@@ -52,14 +34,14 @@ Public Class StrumentiListaTests
                    F.FrmGrafico.PulsTracciaSel.PerformClick()
                    Dim colore = colore_grafico
                    ' y = -4x passes through (0,5; -2), not through (1; 2).
-                   Assert.True(Vicino(colore, 0.5, -2) > 0)
-                   Assert.Equal(0, Vicino(colore, 1, 2))
+                   Assert.True(Tracciato(colore, 0.5, -2))
+                   Assert.False(Tracciato(colore, 1, 2))
                    ' Slider at 30/40: a = 2, redrawn as y = 2x.
                    F.FrmSliderBar1.TrackBar1.Value = 30
                    Assert.Equal("a= 2", F.FrmSliderBar1.Label1.Text)
                    Assert.Equal("2", F.FrmDefFunz.DataGridParametri.Item(4, 0).Value)
-                   Assert.True(Vicino(colore, 1, 2) > 0)
-                   Assert.Equal(0, Vicino(colore, 0.5, -2))
+                   Assert.True(Tracciato(colore, 1, 2))
+                   Assert.False(Tracciato(colore, 0.5, -2))
 
                    ' A name already used, and no name: a message and no new parameter.
                    NuovoParametro("a", "0", "1", "10")
@@ -162,8 +144,8 @@ Public Class StrumentiListaTests
     Public Sub TracciaLOggettoSelezionato()
         Esegui(Sub()
                    Nuovo()
-                   Funzione("x")
-                   Funzione("-x")
+                   DefinisciFunzione("x")
+                   DefinisciFunzione("-x")
                    Dim colore = colore_grafico
                    Dim lista = F.FrmGrafico.ListBoxOggetti
                    Dim griglia = F.FrmGrafico.DataGridOggetti
@@ -173,15 +155,15 @@ Public Class StrumentiListaTests
                    F.FrmGrafico.PulsTracciaSel.PerformClick()
                    Assert.Equal(1, CInt(griglia.Item(1, 0).Value))
                    Assert.Equal(0, CInt(griglia.Item(1, 1).Value))
-                   Assert.True(Vicino(colore, 2, 2) > 0)
-                   Assert.Equal(0, Vicino(colore, 2, -2))
+                   Assert.True(Tracciato(colore, 2, 2))
+                   Assert.False(Tracciato(colore, 2, -2))
                    Assert.Equal(colore.ToArgb(), F.FrmGrafico.PictureBox2.BackColor.ToArgb())
                    ' A double-click on the list draws y = -x too.
                    lista.SelectedIndex = 1
                    Evento(lista, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 20, 0))
                    Assert.Equal(1, CInt(griglia.Item(1, 1).Value))
-                   Assert.True(Vicino(colore, 2, -2) > 0)
-                   Assert.True(Vicino(colore, 2, 2) > 0)
+                   Assert.True(Tracciato(colore, 2, -2))
+                   Assert.True(Tracciato(colore, 2, 2))
                End Sub)
     End Sub
 
@@ -189,36 +171,32 @@ Public Class StrumentiListaTests
     Public Sub CambiaLoStileDellOggetto()
         Esegui(Sub()
                    Nuovo()
-                   Funzione("x")
-                   F.FrmGrafico.PulsTracciaSel.PerformClick()
+                   DefinisciFunzione("x", traccia:=True)
                    Dim g = F.FrmGrafico
                    Dim blu = colore_grafico
                    Dim prima = Pixel(blu)
                    Assert.True(prima > 0)
-                   Try
-                       g.RossoToolStripMenuItem.PerformClick()
-                       Dim rosso = Color.FromArgb(255, 40, 40)
-                       Assert.Equal(rosso.ToArgb(), CType(g.DataGridOggetti.Item(0, 0).Value, Color).ToArgb())
-                       Assert.Equal(0, Pixel(blu))
-                       Dim sottile = Pixel(rosso)
-                       Assert.True(Vicino(rosso, 1, 1) > 0)
-                       g.TratteggioContextMenuItem.PerformClick()
-                       Assert.Equal(1, CInt(g.DataGridOggetti.Item(3, 0).Value))
-                       Dim tratteggiato = Pixel(rosso)
-                       Assert.True(tratteggiato < sottile * 0.9)
-                       g.Spessore6MenuItem.PerformClick()
-                       Assert.Equal(6, CInt(g.DataGridOggetti.Item(2, 0).Value))
-                       Assert.True(Pixel(rosso) > 3 * sottile)
-                       g.RenderingContextMenuItem.PerformClick()
-                       Assert.Equal(1, CInt(g.DataGridOggetti.Item(15, 0).Value))
-                       Assert.True(Vicino(rosso, 1, 1) > 0)
-                   Finally
-                       ' Back to the default style for the objects that later tests draw.
-                       If g.RenderingContextMenuItem.Checked Then g.RenderingContextMenuItem.PerformClick()
-                       If g.TratteggioContextMenuItem.Checked Then g.TratteggioContextMenuItem.PerformClick()
-                       g.Spessore1MenuItem.PerformClick()
-                       g.BluToolStripMenuItem.PerformClick()
-                   End Try
+                   g.RossoToolStripMenuItem.PerformClick()
+                   Dim rosso = Color.FromArgb(255, 40, 40)
+                   Assert.Equal(rosso.ToArgb(), CType(g.DataGridOggetti.Item(0, 0).Value, Color).ToArgb())
+                   Assert.Equal(0, Pixel(blu))
+                   Dim sottile = Pixel(rosso)
+                   Assert.True(Tracciato(rosso, 1, 1))
+                   g.TratteggioContextMenuItem.PerformClick()
+                   Assert.Equal(1, CInt(g.DataGridOggetti.Item(3, 0).Value))
+                   Dim tratteggiato = Pixel(rosso)
+                   Assert.True(tratteggiato < sottile * 0.9)
+                   g.Spessore6MenuItem.PerformClick()
+                   Assert.Equal(6, CInt(g.DataGridOggetti.Item(2, 0).Value))
+                   Assert.True(Pixel(rosso) > 3 * sottile)
+                   g.RenderingContextMenuItem.PerformClick()
+                   Assert.Equal(1, CInt(g.DataGridOggetti.Item(15, 0).Value))
+                   Assert.True(Tracciato(rosso, 1, 1))
+                   ' Back to the default style: the first picture again.
+                   If g.RenderingContextMenuItem.Checked Then g.RenderingContextMenuItem.PerformClick()
+                   If g.TratteggioContextMenuItem.Checked Then g.TratteggioContextMenuItem.PerformClick()
+                   g.Spessore1MenuItem.PerformClick()
+                   g.BluToolStripMenuItem.PerformClick()
                    Assert.Equal(prima, Pixel(blu))
                End Sub)
     End Sub
@@ -227,17 +205,17 @@ Public Class StrumentiListaTests
     Public Sub EliminaLOggettoSelezionato()
         Esegui(Sub()
                    Nuovo()
-                   Funzione("x")
-                   Funzione("-x")
-                   Funzione("x^2-3")
+                   DefinisciFunzione("x")
+                   DefinisciFunzione("-x")
+                   DefinisciFunzione("x^2-3")
                    Dim g = F.FrmGrafico
                    For i = 0 To 2
                        g.ListBoxOggetti.SelectedIndex = i
                        g.PulsTracciaSel.PerformClick()
                    Next
                    Dim colore = colore_grafico
-                   Assert.True(Vicino(colore, 2, -2) > 0)
-                   Assert.True(Vicino(colore, 2, 1) > 0)
+                   Assert.True(Tracciato(colore, 2, -2))
+                   Assert.True(Tracciato(colore, 2, 1))
                    ' "Elimina" removes y = -x from the list and the drawing; the selection moves up.
                    g.ListBoxOggetti.SelectedIndex = 1
                    g.PulsCancSel.PerformClick()
@@ -245,14 +223,14 @@ Public Class StrumentiListaTests
                    Assert.Equal(2, g.ListBoxOggetti.Items.Count)
                    Assert.Equal({"x", "x^2-3"}, {CStr(g.DataGridOggetti.Item(11, 0).Value), CStr(g.DataGridOggetti.Item(11, 1).Value)})
                    Assert.Equal(0, g.ListBoxOggetti.SelectedIndex)
-                   Assert.Equal(0, Vicino(colore, 2, -2))
-                   Assert.True(Vicino(colore, 2, 2) > 0)
+                   Assert.False(Tracciato(colore, 2, -2))
+                   Assert.True(Tracciato(colore, 2, 2))
                    ' The context menu's "Elimina oggetto" removes the selected y = x.
                    g.EliminaContextMenuItem.PerformClick()
                    Assert.Equal(1, g.ListBoxOggetti.Items.Count)
                    Assert.StartsWith("x^2-3 CON x IN", CStr(g.ListBoxOggetti.Items(0)))
-                   Assert.Equal(0, Vicino(colore, 2, 2))
-                   Assert.True(Vicino(colore, 2, 1) > 0)
+                   Assert.False(Tracciato(colore, 2, 2))
+                   Assert.True(Tracciato(colore, 2, 1))
                End Sub)
     End Sub
 
@@ -306,7 +284,7 @@ Public Class StrumentiListaTests
     Public Sub CopiaLaFunzioneEDimensionaLaLista()
         Esegui(Sub()
                    Nuovo()
-                   Funzione("2*x+1")
+                   DefinisciFunzione("2*x+1")
                    Dim g = F.FrmGrafico
                    Clipboard.SetText("-")
                    g.CopiaFunzioneContextMenuItem.PerformClick()
@@ -314,10 +292,10 @@ Public Class StrumentiListaTests
                    ' The arrows enlarge and shrink the list by 198 pixels.
                    Dim altezza = g.ListBoxOggetti.Height
                    Assert.True(g.Label2.Visible)
-                   Evento(g.Label2, "OnClick", EventArgs.Empty)
+                   Clic(g.Label2)
                    Assert.Equal(altezza + 198, g.ListBoxOggetti.Height)
                    Assert.True(g.Label3.Visible And Not g.Label2.Visible)
-                   Evento(g.Label3, "OnClick", EventArgs.Empty)
+                   Clic(g.Label3)
                    Assert.Equal(altezza, g.ListBoxOggetti.Height)
                    Assert.True(g.Label2.Visible)
                End Sub)

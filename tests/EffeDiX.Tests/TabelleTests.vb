@@ -1,50 +1,10 @@
-Imports System.Reflection
-
 ''' <summary>Jobs 25–29: partial sums and Riemann rectangles, and the tables.</summary>
 Public Class TabelleTests
-
-    ''' <summary>A click on a link label (a Label with a Click handler).</summary>
-    Private Shared Sub Clic(c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
-    ''' <summary>A double click on a row of a table.</summary>
-    Private Shared Sub DoppioClic(g As DataGridView, riga As Integer)
-        g.CurrentCell = g.Item(0, riga)
-        Dim m As New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)
-        GetType(DataGridView).GetMethod("OnCellMouseDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance) _
-            .Invoke(g, {New DataGridViewCellMouseEventArgs(0, riga, 0, 0, m)})
-    End Sub
 
     ''' <summary>The shown cells of a table row, joined by "|".</summary>
     Private Shared Function Riga(g As DataGridView, i As Integer, Optional colonne As Integer = 2) As String
         Return String.Join("|", Enumerable.Range(0, colonne).Select(Function(c) CStr(g.Item(c, i).Value)))
     End Function
-
-    ''' <summary>Pixels of a colour in a 9×9 square around a data point.</summary>
-    Private Shared Function Intorno(colore As Color, x As Double, y As Double) As Integer
-        Dim p = Schermo(x, y)
-        Return Pixel(colore, New Rectangle(p.X - 4, p.Y - 4, 9, 9))
-    End Function
-
-    ''' <summary>Esegui, then the default colour and point radius back for the tests that follow: the
-    ''' points that a double click adds are selected, and their colour and radius become the current ones.</summary>
-    Private Shared Sub EseguiERipristina(azione As Action)
-        Esegui(Sub()
-                   Try
-                       azione()
-                   Finally
-                       F.FrmGrafico.BluToolStripMenuItem.PerformClick()
-                       F.FrmImpostazioni.RadioButton4.Checked = True
-                   End Try
-               End Sub)
-    End Sub
-
-    Private Shared Sub DefinisciFunzione(funzione As String)
-        F.FrmGrafico.PulsDefFunz.PerformClick()
-        F.FrmDefFunz.TextBoxInput.Text = funzione
-        F.FrmDefFunz.PulsOk.PerformClick()
-    End Sub
 
     ''' <summary>Job 25.</summary>
     <Fact>
@@ -70,9 +30,9 @@ Public Class TabelleTests
                    Assert.Equal("SOMME PARZIALI Σ(1/2^k) CON k CHE VA DA 1 A N", F.FrmGrafico.ListBoxOggetti.Items(0).ToString())
                    F.FrmGrafico.PulsTracciaSel.PerformClick()
                    ' s(1) = 0,5, s(2) = 0,75, s(3) = 0,875.
-                   Assert.True(Intorno(colore_grafico, 1, 0.5) > 0)
-                   Assert.True(Intorno(colore_grafico, 2, 0.75) > 0)
-                   Assert.True(Intorno(colore_grafico, 3, 0.875) > 0)
+                   Assert.True(Tracciato(colore_grafico, 1, 0.5))
+                   Assert.True(Tracciato(colore_grafico, 2, 0.75))
+                   Assert.True(Tracciato(colore_grafico, 3, 0.875))
                    ' The link opens the table with the term and j.
                    Clic(F.FrmSommeParziali.Label6)
                    Assert.True(F.FrmTabellaSommeParziali.Visible)
@@ -99,8 +59,8 @@ Public Class TabelleTests
                    Assert.Equal("PLURIRETTANGOLO SINISTRO CON F(x)=x^2; MIN=0; MAX=2; N=4", F.FrmGrafico.ListBoxOggetti.Items(2).ToString())
                    F.FrmGrafico.PulsTracciaSel.PerformClick()
                    ' The top sides of the second and third rectangles: f(0,5) = 0,25 and f(1) = 1.
-                   Assert.True(Intorno(colore_grafico, 0.75, 0.25) > 0)
-                   Assert.True(Intorno(colore_grafico, 1.25, 1) > 0)
+                   Assert.True(Tracciato(colore_grafico, 0.75, 0.25))
+                   Assert.True(Tracciato(colore_grafico, 1.25, 1))
                    Clic(F.FrmPlurirettangolo.Label8)
                    With F.FrmTabellaSommeRiemann
                        Assert.True(.Visible)
@@ -112,7 +72,7 @@ Public Class TabelleTests
     ''' <summary>Job 26.</summary>
     <Fact>
     Public Sub TabulaFunzioneDerivataEDerivataSeconda()
-        EseguiERipristina(Sub()
+        Esegui(Sub()
                    Nuovo()
                    DefinisciFunzione("x^2")
                    ' Tabella x, f(x) from the list's context menu, prefilled from the selection.
@@ -144,7 +104,7 @@ Public Class TabelleTests
                    Assert.Equal(2, F.FrmGrafico.ListBoxOggetti.Items.Count)
                    Assert.Equal("PUNTO (0,5; 0,25)", F.FrmGrafico.ListBoxOggetti.Items(1).ToString())
                    Assert.Equal("PUNTO", F.FrmGrafico.DataGridOggetti.Item(7, 1).Value)
-                   Assert.True(Intorno(Color.Red, 0.5, 0.25) > 0)
+                   Assert.True(Tracciato(Color.Red, 0.5, 0.25))
 
                    ' Tabella x, f'(x).
                    F.FrmGrafico.ListBoxOggetti.SelectedIndex = 0
@@ -165,7 +125,7 @@ Public Class TabelleTests
                    Assert.Equal(4, F.FrmGrafico.ListBoxOggetti.Items.Count)
                    Assert.Equal("PUNTO (1; 1)", F.FrmGrafico.ListBoxOggetti.Items(2).ToString())
                    Assert.Equal("VETTORE", F.FrmGrafico.DataGridOggetti.Item(7, 3).Value)
-                   Assert.True(Intorno(Color.DarkOrange, 1, 1) > 0)
+                   Assert.True(Tracciato(Color.DarkOrange, 1, 1))
 
                    ' Tabella x, f''(x).
                    F.FrmGrafico.ListBoxOggetti.SelectedIndex = 0
@@ -184,7 +144,7 @@ Public Class TabelleTests
                    Assert.Equal(6, F.FrmGrafico.ListBoxOggetti.Items.Count)
                    Assert.Equal("PUNTO (-1; 1)", F.FrmGrafico.ListBoxOggetti.Items(4).ToString())
                    Assert.Equal("TESTO", F.FrmGrafico.DataGridOggetti.Item(7, 5).Value)
-                   Assert.True(Intorno(Color.DarkOrange, -1, 1) > 0)
+                   Assert.True(Tracciato(Color.DarkOrange, -1, 1))
                    Assert.Single(Messaggi)
                End Sub)
     End Sub
@@ -192,7 +152,7 @@ Public Class TabelleTests
     ''' <summary>Job 27.</summary>
     <Fact>
     Public Sub TabulaCurvaParametricaSommeParzialiESommeDiRiemann()
-        EseguiERipristina(Sub()
+        Esegui(Sub()
                    Nuovo()
                    ' x = t^2, y = 2t for t from 0 to 2.
                    F.FrmGrafico.TabellaCurvaParametricaToolStripMenuItem.PerformClick()
@@ -214,7 +174,7 @@ Public Class TabelleTests
                    ' A double click draws the point (x(t); y(t)).
                    DoppioClic(g, 2)
                    Assert.Equal("PUNTO (1; 2)", F.FrmGrafico.ListBoxOggetti.Items(0).ToString())
-                   Assert.True(Intorno(colore_grafico, 1, 2) > 0)
+                   Assert.True(Tracciato(colore_grafico, 1, 2))
 
                    ' Partial sums table, prefilled from the selected SOMME PARZIALI object.
                    F.FrmGrafico.SommeParzialiToolStripMenuItem.PerformClick()
@@ -263,7 +223,7 @@ Public Class TabelleTests
     ''' <summary>Job 28.</summary>
     <Fact>
     Public Sub TabulaSoluzioniEquazioniDifferenziali()
-        EseguiERipristina(Sub()
+        Esegui(Sub()
                    Nuovo()
                    ' y' = y, y(0) = 1: y = e^x.
                    F.FrmGrafico.EquazioneDifferenzialeDelPrimoOrdineToolStripMenuItem.PerformClick()
@@ -348,7 +308,7 @@ Public Class TabelleTests
                    Assert.Equal("1|0,5403|-0,8415", Riga(g, 10, 3))
                    DoppioClic(g, 10)
                    Assert.Equal("PUNTO (0,5403; -0,8415)", F.FrmGrafico.ListBoxOggetti.Items(3).ToString())
-                   Assert.True(Intorno(Color.Red, 0.5403, -0.8415) > 0)
+                   Assert.True(Tracciato(Color.Red, 0.5403, -0.8415))
                    Assert.Single(Messaggi)
                End Sub)
     End Sub
@@ -356,7 +316,7 @@ Public Class TabelleTests
     ''' <summary>Job 29.</summary>
     <Fact>
     Public Sub TabulaOrbiteDiscrete()
-        EseguiERipristina(Sub()
+        Esegui(Sub()
                    Nuovo()
                    ' f(x) = 1-x from x0 = 0,3: 0,3; 0,7; 0,3; 0,7.
                    F.FrmGrafico.OrbitaDiscreta1DToolStripMenuItem.PerformClick()
@@ -385,7 +345,7 @@ Public Class TabelleTests
                    ' A double click draws the point (x1; x1) on y = x.
                    DoppioClic(g, 1)
                    Assert.Equal("PUNTO (0,7; 0,7)", F.FrmGrafico.ListBoxOggetti.Items(1).ToString())
-                   Assert.True(Intorno(Color.Red, 0.7, 0.7) > 0)
+                   Assert.True(Tracciato(Color.Red, 0.7, 0.7))
 
                    ' f(x, y) = x+y, g(x, y) = x-y from (1; 1).
                    F.FrmGrafico.OrbitaDiscreta2DToolStripMenuItem.PerformClick()

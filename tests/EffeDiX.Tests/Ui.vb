@@ -118,9 +118,30 @@ Public Module Ui
         Return Pixel(colore, New Rectangle(p.X - 3, p.Y - 3, 7, 7)) > 0
     End Function
 
-    ''' <summary>A click on a label that works as a link in its dialog.</summary>
+    ''' <summary>Runs a protected On... method of a control, as the user's key, mouse or click would.</summary>
+    Public Sub Evento(c As Control, metodo As String, e As EventArgs)
+        c.GetType().GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
+    End Sub
+
+    ''' <summary>A click on a control that has no PerformClick, e.g. a label that works as a link in
+    ''' its dialog.</summary>
     Public Sub Clic(c As Control)
-        c.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        Evento(c, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>A double click on a row of a table.</summary>
+    Public Sub DoppioClic(g As DataGridView, riga As Integer)
+        g.CurrentCell = g.Item(0, riga)
+        Evento(g, "OnCellMouseDoubleClick", New DataGridViewCellMouseEventArgs(0, riga, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
+    End Sub
+
+    ''' <summary>Defines f through FrmDefFunz ("Def. funzione"), which lists it; with traccia, draws it
+    ''' too (Traccia on the main form).</summary>
+    Public Sub DefinisciFunzione(testo As String, Optional traccia As Boolean = False)
+        F.FrmGrafico.PulsDefFunz.PerformClick()
+        F.FrmDefFunz.TextBoxInput.Text = testo
+        F.FrmDefFunz.PulsOk.PerformClick()
+        If traccia Then F.FrmGrafico.PulsTracciaSel.PerformClick()
     End Sub
 
     ''' <summary>Pixel position of the data point (x, y) on the plot, as the engine maps it.</summary>

@@ -21,7 +21,7 @@ Public Class VettoriTestoTests
                    Dim colore = colore_grafico
                    Assert.Equal(0, Pixel(colore))
                    g.PulsTracciaSel.PerformClick()
-                   Assert.True(Disegnato(colore, 2, 1.5))
+                   Assert.True(Tracciato(colore, 2, 1.5))
 
                    ' p, the projection of u = (3; 1) on v = (1; 1), is (2; 2): applied at (0; -3) it ends at (2; -1).
                    g.PulsVet.PerformClick()
@@ -34,11 +34,11 @@ Public Class VettoriTestoTests
                    End With
                    Assert.Equal("VETPROIEZ", g.DataGridOggetti.Item(7, 1).Value)
                    Assert.Equal("VETTORE P PROIEZIONE DI (3; 1) SU (1; 1) APPLICATO IN (0; -3)", g.ListBoxOggetti.Items(1).ToString())
-                   Assert.False(Disegnato(colore, 1, -2))
+                   Assert.False(Tracciato(colore, 1, -2))
                    g.PulsTracciaSel.PerformClick()
-                   Assert.True(Disegnato(colore, 1, -2))
+                   Assert.True(Tracciato(colore, 1, -2))
                    ' Not u itself, which would end at (3; -2).
-                   Assert.False(Disegnato(colore, 2.5, -2.2))
+                   Assert.False(Tracciato(colore, 2.5, -2.2))
 
                    ' q = u − p = (1; -1): applied at (-3; 2) it ends at (-2; 1).
                    g.VetQToolStripMenuItem.PerformClick()
@@ -50,9 +50,9 @@ Public Class VettoriTestoTests
                    End With
                    Assert.Equal("VETQ", g.DataGridOggetti.Item(7, 2).Value)
                    Assert.Equal("VETTORE Q PROIEZIONE DI (3; 1) SU UNA RETTA ORTOGONALE A (1; 1) APPLICATO IN (-3; 2)", g.ListBoxOggetti.Items(2).ToString())
-                   Assert.False(Disegnato(colore, -2.5, 1.5))
+                   Assert.False(Tracciato(colore, -2.5, 1.5))
                    g.PulsTracciaSel.PerformClick()
-                   Assert.True(Disegnato(colore, -2.5, 1.5))
+                   Assert.True(Tracciato(colore, -2.5, 1.5))
 
                    ' A component in x is refused.
                    g.PulsVet.PerformClick()
@@ -97,8 +97,7 @@ Public Class VettoriTestoTests
                    ' LabelCoord (which the mouse moving over the plot sets), into it and into Testo.
                    g.EspressioneToolStripMenuItem.PerformClick()
                    g.LabelCoord.Text = "-3; -1,5"
-                   GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-                       Invoke(g, {New KeyEventArgs(Keys.F8)})
+                   Evento(g, "OnKeyDown", New KeyEventArgs(Keys.F8))
                    With F.FrmEspressione
                        Assert.Equal("-3", .TextBoxAscissa.Text)
                        Assert.Equal("-1,5", .TextBoxOrdinata.Text)
@@ -124,24 +123,3 @@ Public Class VettoriTestoTests
                End Sub)
     End Sub
 End Class
-
-Friend Module Tratti
-    ''' <summary>True if, within 3 pixels of the data point, the plot has pixels of the colour or of the
-    ''' colour at least half blended with the white background, as a thin anti-aliased line leaves
-    ''' them.</summary>
-    Friend Function Disegnato(colore As Color, x As Double, y As Double) As Boolean
-        Dim p = Schermo(x, y)
-        Dim k = {CInt(colore.R), colore.G, colore.B}
-        Dim j = Array.IndexOf(k, k.Min())
-        For px = p.X - 3 To p.X + 3
-            For py = p.Y - 3 To p.Y + 3
-                If px < 0 OrElse py < 0 OrElse px >= ImBitMap.Width OrElse py >= ImBitMap.Height Then Continue For
-                Dim c = ImBitMap.GetPixel(px, py)
-                Dim v = {CInt(c.R), c.G, c.B}
-                Dim alfa = (255 - v(j)) / (255 - k(j))
-                If alfa >= 0.5 AndAlso Enumerable.Range(0, 3).Sum(Function(i) Math.Abs(v(i) - (255 - alfa * (255 - k(i))))) < 40 Then Return True
-            Next
-        Next
-        Return False
-    End Function
-End Module

@@ -1,12 +1,5 @@
-Imports System.Reflection
-
 ''' <summary>Jobs 49–52: zoom and scale, pan and scroll, the plane region, the settings.</summary>
 Public Class VistaTests
-
-    ''' <summary>Runs a protected On... method of a control, as the user's key, mouse or click would.</summary>
-    Private Shared Sub Evento(controllo As Control, metodo As String, argomenti As EventArgs)
-        controllo.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(controllo, {argomenti})
-    End Sub
 
     Private Shared Sub Tasto(tasto As Keys)
         Evento(F.FrmGrafico, "OnKeyDown", New KeyEventArgs(tasto))
@@ -23,12 +16,6 @@ Public Class VistaTests
         Cursor.Position = Point.Empty
     End Sub
 
-    Private Shared Sub DefFunz(testo As String)
-        F.FrmGrafico.PulsDefFunz.PerformClick()
-        F.FrmDefFunz.TextBoxInput.Text = testo
-        F.FrmDefFunz.PulsOk.PerformClick()
-    End Sub
-
     Private Shared Sub Piano(a As Double, b As Double, c As Double, d As Double)
         Assert.Equal(a, x1, 6)
         Assert.Equal(b, x2, 6)
@@ -36,29 +23,15 @@ Public Class VistaTests
         Assert.Equal(d, y2, 6)
     End Sub
 
-    ''' <summary>Whether the object's colour is drawn within 3 pixels of (x; y). A thin sloping line's
-    ''' anti-aliasing may leave no pixel within Pixel's tolerance, hence a wider one here.</summary>
-    Private Shared Function Tracciato(x As Double, y As Double) As Boolean
-        Dim p = Schermo(x, y), c = colore_grafico
-        For i = p.X - 3 To p.X + 3
-            For j = p.Y - 3 To p.Y + 3
-                Dim q = ImBitMap.GetPixel(i, j)
-                If Math.Abs(CInt(q.R) - c.R) + Math.Abs(CInt(q.G) - c.G) + Math.Abs(CInt(q.B) - c.B) < 120 Then Return True
-            Next
-        Next
-        Return False
-    End Function
-
     <Fact>
     Public Sub ZoomaEScalaIlPiano()
         Esegui(Sub()
                    Nuovo()
-                   DefFunz("x")
-                   F.FrmGrafico.PulsTracciaSel.PerformClick()
+                   DefinisciFunzione("x", traccia:=True)
                    ' Zoom icons: ten animated steps halve or double every bound.
                    F.FrmGrafico.PulsZoomPiù.PerformClick()
                    Piano(-2, 2, -2, 2)
-                   Assert.True(Tracciato(1.5, 1.5))
+                   Assert.True(Tracciato(colore_grafico, 1.5, 1.5))
                    F.FrmGrafico.PulsZoomMeno.PerformClick()
                    Piano(-4, 4, -4, 4)
                    ' Keys I / R.
@@ -69,7 +42,7 @@ Public Class VistaTests
                    ' Compress / dilate x and y, their resets, and keys 1–4.
                    F.FrmGrafico.PulsComprimeX.PerformClick()
                    Piano(-8, 8, -4, 4)
-                   Assert.True(Tracciato(3, 3))
+                   Assert.True(Tracciato(colore_grafico, 3, 3))
                    F.FrmGrafico.PulsDilataY.PerformClick()
                    Piano(-8, 8, -2, 2)
                    F.FrmGrafico.PulsResetDilataX.PerformClick()
@@ -96,7 +69,7 @@ Public Class VistaTests
                    z.PulsOK.PerformClick()
                    Piano(0, 2, 1, 3)
                    Assert.Equal(10, NumGradX)
-                   Assert.True(Tracciato(1.5, 1.5))
+                   Assert.True(Tracciato(colore_grafico, 1.5, 1.5))
                    z.ComboBox_d.SelectedIndex = 6
                    Piano(0.5, 1.5, 1.5, 2.5)
                    z.TextBoxX.Text = "2x"
@@ -138,8 +111,7 @@ Public Class VistaTests
                    ' Continuous scroll: 5 divisions (settings: 5 intervals of 4 frames); with the
                    ' selected f and "Adatta y" the y range follows f.
                    Nuovo()
-                   DefFunz("x^2")
-                   F.FrmGrafico.PulsTracciaSel.PerformClick()
+                   DefinisciFunzione("x^2", traccia:=True)
                    F.FrmImpostazioni.CheckBoxAuto.Checked = True
                    Try
                        F.FrmGrafico.PulsTraslDxVeloce.PerformClick()
@@ -148,7 +120,7 @@ Public Class VistaTests
                    End Try
                    Piano(1, 9, 1, 81)
                    Assert.Equal(5, Tx)
-                   Assert.True(Tracciato(3, 9))
+                   Assert.True(Tracciato(colore_grafico, 3, 9))
                    ' "Alt" during the scroll stops it after the first frame (a quarter division).
                    F.FrmGrafico.BeginInvoke(Sub() F.FrmGrafico.PulsAlt.PerformClick())
                    F.FrmGrafico.PulsTraslSxVeloce.PerformClick()
@@ -172,22 +144,21 @@ Public Class VistaTests
                    F.FrmGrafico.PulsReset.PerformClick()
                    Piano(-1.5, 2.5, -2, 2)
                    ' Fit y to the selected f: x^2 on [-1,5; 2,5] ranges over [0; 6,25].
-                   DefFunz("x^2")
-                   F.FrmGrafico.PulsTracciaSel.PerformClick()
+                   DefinisciFunzione("x^2", traccia:=True)
                    F.FrmGrafico.PulsImpostaIntervalloY.PerformClick()
                    Piano(-1.5, 2.5, 0, 6.25)
-                   Assert.True(Tracciato(2, 4))
+                   Assert.True(Tracciato(colore_grafico, 2, 4))
                    ' A constant function has no range to fit: y stays.
-                   DefFunz("3")
+                   DefinisciFunzione("3")
                    F.FrmGrafico.PulsImpostaIntervalloY.PerformClick()
                    Piano(-1.5, 2.5, 0, 6.25)
                    ' 1:1 makes the plot square, and the settings follow.
-                   Evento(F.FrmGrafico.CheckBox1, "OnClick", EventArgs.Empty)
+                   Clic(F.FrmGrafico.CheckBox1)
                    Assert.True(F.FrmGrafico.CheckBox1.Checked)
                    Assert.Equal(1, rapporto_aspetto)
                    Assert.True(F.FrmImpostazioni.RadioButton2.Checked)
                    Assert.Equal(ImBitMap.Height, ImBitMap.Width)
-                   Evento(F.FrmGrafico.CheckBox1, "OnClick", EventArgs.Empty)
+                   Clic(F.FrmGrafico.CheckBox1)
                    Assert.Equal(0, rapporto_aspetto)
                    Assert.Equal(F.FrmGrafico.PictureBox1.Width, ImBitMap.Width)
                End Sub)
@@ -217,8 +188,7 @@ Public Class VistaTests
                    imp.PulsOK.PerformClick()
                    Piano(-2, 2, -1, 1)
                    ' The thickness is used by the next Traccia: y = 1/2 drawn 1 and then 3 pixels thick.
-                   DefFunz("1/2")
-                   F.FrmGrafico.PulsTracciaSel.PerformClick()
+                   DefinisciFunzione("1/2", traccia:=True)
                    Dim p = Schermo(1, 0.5)
                    Dim striscia As New Rectangle(p.X, p.Y - 10, 1, 21)
                    Dim sottile = Pixel(colore_grafico, striscia)
@@ -229,7 +199,6 @@ Public Class VistaTests
                        Assert.Equal(3, F.FrmGrafico.DataGridOggetti.Item(2, 0).Value)
                        Assert.True(Pixel(colore_grafico, striscia) >= sottile + 2)
                    Finally
-                       imp.TrackBar1.Value = 1
                        imp.Close()
                    End Try
                End Sub)
