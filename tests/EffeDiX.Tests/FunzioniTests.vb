@@ -13,8 +13,7 @@ Public Class FunzioniTests
                    Assert.Equal("GRAF", F.FrmGrafico.DataGridOggetti.Item(7, 0).Value)
                    Assert.Contains("x^2-1", F.FrmGrafico.ListBoxOggetti.Items(0).ToString())
                    Dim colore = colore_grafico
-                   ' Nothing is drawn before Traccia (a whole-plot count would also meet the red axis
-                   ' labels when an earlier test left red as the current colour).
+                   ' Nothing is drawn before Traccia.
                    Assert.False(Tracciato(colore, 0, -1) OrElse Tracciato(colore, 2, 3))
                    F.FrmGrafico.PulsTracciaSel.PerformClick()
                    ' The parabola passes through (0; -1) and (2; 3).
