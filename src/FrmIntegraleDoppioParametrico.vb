@@ -713,7 +713,7 @@ Public Class FrmIntegraleDoppioParametrico
         Dim total As Double = 0.0
         For Each t In triangles
             Dim val = IntegrateTriangleAdaptive(t.Item1, t.Item2, t.Item3, func, tol, maxDepth, 0)
-            If FlagOK = False Or val = Nothing Then Return Nothing
+            If FlagOK = False Then Return Nothing
             total += val
 
             ' Progress bar

@@ -18,6 +18,8 @@ Public Class DatiTests
                    g.ToolStripMenuItemDisper1.PerformClick()
                    With F.FrmGraficoDispersione
                        Dati(.DataGridView1, .PulsCancella, "-2", "1", "0", "-1", "1.5", "2")
+                       ' "Unisci i punti": No (other jobs fill this dialog with joined points).
+                       .RadioButton0.Checked = True
                        .PulsOk.PerformClick()
                    End With
                    Assert.Empty(Messaggi)

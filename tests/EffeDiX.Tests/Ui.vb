@@ -38,6 +38,12 @@ Public Module Ui
             t.IsBackground = True
             t.Start()
             pronto.WaitOne()
+            ' The UI thread's message loop ends before the runtime shuts down: left running, it met
+            ' the runtime's shutdown in native code (SIGSEGV) and the test host never exited.
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
+                                                                porta.BeginInvoke(New Action(AddressOf Application.ExitThread))
+                                                                t.Join(10000)
+                                                            End Sub
         End If
         Dim errore As Exception = Nothing
         porta.Invoke(Sub()
@@ -116,6 +122,11 @@ Public Module Ui
     Public Function Tracciato(colore As Color, x As Double, y As Double) As Boolean
         Dim p = Schermo(x, y)
         Return Pixel(colore, New Rectangle(p.X - 3, p.Y - 3, 7, 7)) > 0
+    End Function
+
+    ''' <summary>n columns of row i of the object grid from column da (the type tag), joined by "|".</summary>
+    Public Function RigaOggetto(i As Integer, n As Integer, Optional da As Integer = 7) As String
+        Return String.Join("|", Enumerable.Range(da, n).Select(Function(j) CStr(F.FrmGrafico.DataGridOggetti(j, i).Value)))
     End Function
 
     ''' <summary>Runs a protected On... method of a control, as the user's key, mouse or click would.</summary>
