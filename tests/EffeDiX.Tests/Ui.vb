@@ -38,12 +38,9 @@ Public Module Ui
             t.IsBackground = True
             t.Start()
             pronto.WaitOne()
-            ' The UI thread's message loop ends before the runtime shuts down: left running, it met
-            ' the runtime's shutdown in native code (SIGSEGV) and the test host never exited.
-            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
-                                                                porta.BeginInvoke(New Action(AddressOf Application.ExitThread))
-                                                                t.Join(10000)
-                                                            End Sub
+            ' The test host ends here, once it has reported every result: Mono's own shutdown of the
+            ' WinForms and GDI+ objects sometimes died in native code (SIGSEGV) and then never exited.
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Process.GetCurrentProcess().Kill()
         End If
         Dim errore As Exception = Nothing
         porta.Invoke(Sub()
