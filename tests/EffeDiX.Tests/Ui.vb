@@ -9,6 +9,10 @@ Imports System.Threading
 Public Module Ui
     Private porta As Control
     Private cultura As Globalization.CultureInfo
+    ''' <summary>An exception that an event of the message loop raised during the body.</summary>
+    Private erroreCiclo As Exception
+    ''' <summary>Set when a body did not end in time: the UI thread is taken, later tests fail at once.</summary>
+    Private bloccato As String
     Public Messaggi As New List(Of String)
     ''' <summary>The answer given to the next message boxes.</summary>
     Public Risposta As DialogResult = DialogResult.OK
@@ -29,32 +33,56 @@ Public Module Ui
                                     Dim chiudi As New Windows.Forms.Timer With {.Interval = 100}
                                     AddHandler chiudi.Tick, AddressOf ChiudiMessaggi
                                     chiudi.Start()
-                                    F.FrmGrafico.Show()
-                                    cultura = Thread.CurrentThread.CurrentCulture
+                                    ' An exception in a timer or paint event fails the test instead of
+                                    ' opening a modal exception window that nobody closes.
+                                    AddHandler Application.ThreadException, Sub(o, e) erroreCiclo = e.Exception
+                                    Try
+                                        F.FrmGrafico.Show()
+                                        cultura = Thread.CurrentThread.CurrentCulture
+                                    Catch ex As Exception
+                                        bloccato = "none, FrmGrafico did not start: " & ex.ToString()
+                                    End Try
                                     pronto.Set()
-                                    Application.Run()
+                                    If bloccato Is Nothing Then Application.Run()
                                 End Sub)
             t.SetApartmentState(ApartmentState.STA)
             t.IsBackground = True
             t.Start()
-            pronto.WaitOne()
+            If Not pronto.WaitOne(TimeSpan.FromMinutes(10)) Then bloccato = "FrmGrafico's start did not end in 10 minutes"
+            ' Under load, Mono's Application.DoEvents sleeps up to 15 ms for an X event that doesn't come,
+            ' and the program's long loops call it at every step: a call posted every millisecond wakes it.
+            Dim sveglia As New Thread(Sub()
+                                          Do
+                                              Thread.Sleep(1)
+                                              porta.BeginInvoke(New Action(Sub()
+                                                                           End Sub))
+                                          Loop
+                                      End Sub) With {.IsBackground = True}
+            sveglia.Start()
             ' The test host ends here, once it has reported every result: Mono's own shutdown of the
             ' WinForms and GDI+ objects sometimes died in native code (SIGSEGV) and then never exited.
             AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Process.GetCurrentProcess().Kill()
         End If
+        If bloccato IsNot Nothing Then Throw New Exception("UI thread still taken by an earlier test; open forms: " & bloccato)
         Dim errore As Exception = Nothing
-        porta.Invoke(Sub()
-                         Try
-                             ' Invoke runs the body under the calling thread's culture; the program
-                             ' runs under the one that its main form's Load chose.
-                             Thread.CurrentThread.CurrentCulture = cultura
-                             Messaggi.Clear()
-                             Risposta = DialogResult.OK
-                             azione()
-                         Catch ex As Exception
-                             errore = ex
-                         End Try
-                     End Sub)
+        Dim corsa = porta.BeginInvoke(Sub()
+                                          Try
+                                              ' Invoke runs the body under the calling thread's culture; the program
+                                              ' runs under the one that its main form's Load chose.
+                                              Thread.CurrentThread.CurrentCulture = cultura
+                                              Messaggi.Clear()
+                                              Risposta = DialogResult.OK
+                                              erroreCiclo = Nothing
+                                              azione()
+                                              errore = erroreCiclo
+                                          Catch ex As Exception
+                                              errore = ex
+                                          End Try
+                                      End Sub)
+        If Not corsa.AsyncWaitHandle.WaitOne(TimeSpan.FromMinutes(10)) Then
+            bloccato = String.Join(", ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType().Name))
+            Throw New TimeoutException("The test did not end in 10 minutes; open forms: " & bloccato)
+        End If
         If errore IsNot Nothing Then Throw New Exception("UI: " & errore.ToString(), errore)
     End Sub
 
