@@ -1,20 +1,11 @@
 ''' <summary>Jobs 30–33: definite, double and curve integrals, antiderivatives.</summary>
 Public Class IntegraliTests
 
-    ''' <summary>Under Mono each repaint of a dialog's progress bar on screen costs ~10 ms inside the
-    ''' dialog's DoEvents loop (10000 steps); moved off screen, the same loop takes a few seconds.</summary>
-    Private Sub FuoriSchermo(d As Form)
-        d.Location = New Point(5000, 5000)
-        Attendi(0.2)
-    End Sub
-
     <Fact>
     Public Sub CalcolaUnIntegraleDefinito()
         Esegui(Sub()
                    Nuovo()
-                   F.FrmGrafico.PulsDefFunz.PerformClick()
-                   F.FrmDefFunz.TextBoxInput.Text = "x^2"
-                   F.FrmDefFunz.PulsOk.PerformClick()
+                   DefinisciFunzione("x^2")
                    F.FrmGrafico.PulsIntegrale.PerformClick()
                    With F.FrmIntegrale
                        Assert.True(.Visible)
@@ -122,13 +113,10 @@ Public Class IntegraliTests
                    g.ToolStripMenuItemIntDoppio5.PerformClick()
                    With F.FrmIntegraleDoppioParametrico
                        ' Inside the unit circle: area π.
-                       Dim dove = .Location
-                       FuoriSchermo(F.FrmIntegraleDoppioParametrico)
                        .TextBox_x1.Text = "0" : .TextBox_x2.Text = "2pi" : .TextBox1.Text = "cost" : .TextBox2.Text = "sint" : .TextBoxFunz.Text = "1" : .CheckBox1.Checked = False
                        .PulsOk.PerformClick()
                        Assert.Equal("3,14159", .TextBoxIntegrale.Text)
                        Clic(.Label6)
-                       .Location = dove
                    End With
                    Assert.Equal("CURVA|COSt|SINt|0|0|2*PI", RigaOggetto(8, 6))
                    Assert.Empty(Messaggi)
@@ -143,8 +131,6 @@ Public Class IntegraliTests
                    Dim g = F.FrmGrafico
                    g.IntegraleCurvilineoToolStripMenuItem.PerformClick()
                    With F.FrmIntegraleCurvilineo
-                       Dim dove = .Location
-                       FuoriSchermo(F.FrmIntegraleCurvilineo)
                        .TextBox_a.Text = "0" : .TextBox_b.Text = "2pi" : .TextBox1.Text = "cost" : .TextBox2.Text = "sint" : .TextBox_h.Text = "" : .CheckBox1.Checked = False
                        .PulsOk.PerformClick()
                        Assert.Equal({"Dato non definito"}, Messaggi.ToArray())
@@ -154,7 +140,6 @@ Public Class IntegraliTests
                        .PulsOk.PerformClick()
                        Assert.Equal("3,14", .TextBoxIntegrale.Text)
                        Clic(.Label5) : Clic(.Label7) : Clic(.Label8)
-                       .Location = dove
                    End With
                    Assert.Equal("CURVA|COSt|SINt|0|0|2*PI", RigaOggetto(0, 6))
                    Assert.Equal("PUNTO|COS(0)|SIN(0)", RigaOggetto(1, 3))
@@ -163,21 +148,16 @@ Public Class IntegraliTests
                    g.PulsIntCurv.PerformClick()
                    g.ToolStripMenuItemIntCurv2.PerformClick()
                    With F.FrmIntegraleFormaDiff
-                       Dim dove = .Location
-                       FuoriSchermo(F.FrmIntegraleFormaDiff)
                        ' Work of (−y, x) around the unit circle = 2π.
                        .TextBox_a.Text = "0" : .TextBox_b.Text = "2pi" : .TextBox1.Text = "cost" : .TextBox2.Text = "sint" : .TextBoxA.Text = "-y" : .TextBoxB.Text = "x" : .CheckBox1.Checked = False
                        .PulsOk.PerformClick()
                        Assert.Equal("6,28", .TextBoxIntegrale.Text)
                        Clic(.Label11)
-                       .Location = dove
                    End With
                    Assert.Equal("CAMPO|-y|x|0|1/2|1/4|NORM", RigaOggetto(3, 7))
 
                    g.IntegraleDiFlussoToolStripMenuItem.PerformClick()
                    With F.FrmIntegraleFlusso
-                       Dim dove = .Location
-                       FuoriSchermo(F.FrmIntegraleFlusso)
                        ' Flux of (x, y) through the unit circle = 2π, outwards with the standard orientation.
                        .TextBox_a.Text = "0" : .TextBox_b.Text = "2pi" : .TextBox1.Text = "cost" : .TextBox2.Text = "sint" : .TextBoxA.Text = "x" : .TextBoxB.Text = "y" : .CheckBox1.Checked = False
                        .RadioButton1.Checked = True
@@ -187,15 +167,12 @@ Public Class IntegraliTests
                        .PulsOk.PerformClick()
                        Assert.Equal("-6,28", .TextBoxIntegrale.Text)
                        Clic(.Label6)
-                       .Location = dove
                    End With
                    Assert.Equal("VETTORE|COSt|SINt", RigaOggetto(4, 3))
 
                    g.PulsIntCurv.PerformClick()
                    g.ToolStripMenuItemIntCurv4.PerformClick()
                    With F.FrmIntegraleComplesso
-                       Dim dove = .Location
-                       FuoriSchermo(F.FrmIntegraleComplesso)
                        Clic(.Label11)
                        With F.FrmEqSegmento
                            .TextBox_z1x.Text = "0" : .TextBox_z1y.Text = "0" : .TextBox_z2x.Text = "1" : .TextBox_z2y.Text = "1"
@@ -206,7 +183,6 @@ Public Class IntegraliTests
                        .TextBoxA.Text = "x" : .TextBoxB.Text = "y" : .CheckBox1.Checked = False
                        .PulsOk.PerformClick()
                        Assert.Equal("0+1i", .TextBoxIntegrale.Text)
-                       .Location = dove
                    End With
                    Assert.Empty(Messaggi)
                    Assert.Equal(5, g.ListBoxOggetti.Items.Count)
