@@ -50,7 +50,7 @@ Public Class FrmImpostazioni
         For Each t As TextBox In {TextBoxX1, TextBoxX2, TextBoxY1, TextBoxY2}
             If Not ValidaNumeroDecimale(t.Text) Then t.Focus() : Exit Sub
         Next
-        For Each t As TextBox In {TextBoxNGraduazioniX, TextBoxNGraduazioniY}
+        For Each t As TextBox In {TextBoxNGraduazioniX, TextBoxNGraduazioniY, TextBoxNumIntervalliScorr, TextBoxNumSottoIntervalli}
             If Not ValidaNumeroInteroPositivo(t.Text) Then t.Focus() : Exit Sub
         Next
         If CDbl(TextBoxX1.Text) >= CDbl(TextBoxX2.Text) Then MsgBox("Deve essere x1 < x2", MsgBoxStyle.Exclamation) : TextBoxX1.Focus() : Exit Sub

@@ -153,7 +153,7 @@ Public Class FrmIntorno
         Else
             RadioButton2.Checked = True
         End If
-        If FrmGrafico.DataGridOggetti(12, i).Value = "0" Then
+        If FrmGrafico.DataGridOggetti(12, i).Value = "" Then
             CheckBox1.Checked = False
         Else
             CheckBox1.Checked = True

@@ -38,7 +38,7 @@ Public Class FrmPuntoX0
         FrmTabella.TextBoxMin.Text = Me.TextBoxX0.Text + "-0,01"
         FrmTabella.TextBoxMax.Text = Me.TextBoxX0.Text + "+0,01"
         FrmTabella.TextBoxPasso.Text = "0,001"
-        Me.Dispose()
+        Me.Close()
         FrmTabella.Focus()
 
     End Sub
@@ -59,7 +59,7 @@ Public Class FrmPuntoX0
     'ANNULLA
     '
     Private Sub PulsAnnulla_Click(sender As Object, e As EventArgs) Handles PulsAnnulla.Click
-        Me.Dispose()
+        Me.Close()
         FrmTabella.Focus()
     End Sub
 End Class

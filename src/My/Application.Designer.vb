@@ -23,10 +23,5 @@ Namespace My
         Protected Overrides Sub OnCreateMainForm()
             Me.MainForm = Global.EffeDiX.FrmGrafico
         End Sub
-
-        <Global.System.Diagnostics.DebuggerStepThroughAttribute()>
-        Protected Overrides Sub OnCreateSplashScreen()
-            Me.SplashScreen = Global.EffeDiX.SplashScreen1
-        End Sub
     End Class
 End Namespace

@@ -260,6 +260,7 @@ Public Class FileTests
                    Assert.Equal("Si è verificato un errore nella lettura del file cronologia", Messaggi.Single())
                    Assert.Equal(0, c.num_oggetti)
                    Assert.Equal(0, c.ListBoxCronologia.Items.Count)
+                   File.Delete(Dati("cronologia9.txt"))
                    c.Close()
                End Sub)
     End Sub

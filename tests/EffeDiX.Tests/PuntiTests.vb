@@ -163,6 +163,12 @@ Public Class PuntiTests
                    F.FrmIntorno.PulsOk.PerformClick()
                    Assert.Equal("Immettere un numero reale positivo", Messaggi(0))
                    Assert.Equal(1, F.FrmGrafico.ListBoxOggetti.Items.Count)
+                   ' One drawn without its strip reopens ("Apri finestra oggetto") with the box unticked.
+                   F.FrmIntorno.TextBoxRaggio.Text = "1"
+                   F.FrmIntorno.CheckBox1.Checked = False
+                   F.FrmIntorno.PulsOk.PerformClick()
+                   F.FrmGrafico.ApriFinestraOggettoContextMenuItem.PerformClick()
+                   Assert.False(F.FrmIntorno.CheckBox1.Checked)
                End Sub)
     End Sub
 

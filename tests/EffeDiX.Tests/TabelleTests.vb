@@ -105,6 +105,17 @@ Public Class TabelleTests
                    Assert.Equal("PUNTO (0,5; 0,25)", F.FrmGrafico.ListBoxOggetti.Items(1).ToString())
                    Assert.Equal("PUNTO", F.FrmGrafico.DataGridOggetti.Item(7, 1).Value)
                    Assert.True(Tracciato(Color.Red, 0.5, 0.25))
+                   ' "Intorno": x₀ = 1 gives the range 1 ± 0,01 with step 0,001, and the windows answer again.
+                   F.FrmGrafico.BeginInvoke(Sub()
+                                                F.FrmPuntoX0.TextBoxX0.Text = "1"
+                                                F.FrmPuntoX0.PulsOk.PerformClick()
+                                            End Sub)
+                   Clic(F.FrmTabella.Label7)
+                   Assert.Equal("1-0,01|1+0,01|0,001", String.Join("|", {F.FrmTabella.TextBoxMin.Text, F.FrmTabella.TextBoxMax.Text, F.FrmTabella.TextBoxPasso.Text}))
+                   Assert.True(F.FrmTabella.Enabled AndAlso F.FrmGrafico.Enabled)
+                   F.FrmGrafico.BeginInvoke(Sub() F.FrmPuntoX0.PulsAnnulla.PerformClick())
+                   Clic(F.FrmTabella.Label7)
+                   Assert.True(F.FrmTabella.Enabled AndAlso F.FrmGrafico.Enabled)
 
                    ' Tabella x, f'(x).
                    F.FrmGrafico.ListBoxOggetti.SelectedIndex = 0

@@ -49,13 +49,18 @@ Public Module Ui
             t.IsBackground = True
             t.Start()
             If Not pronto.WaitOne(TimeSpan.FromMinutes(10)) Then bloccato = "FrmGrafico's start did not end in 10 minutes"
-            ' Under load, Mono's Application.DoEvents sleeps up to 15 ms for an X event that doesn't come,
-            ' and the program's long loops call it at every step: a call posted every millisecond wakes it.
+            ' Mono's Application.DoEvents waits up to 15 ms on its X connection and its wake-up socket
+            ' when an X event was pending but dropped, and the program's long loops call it at every step:
+            ' a byte written to that socket every millisecond ends the wait. (A posted call does not: Mono
+            ' runs it inside the wait and waits on.)
+            Dim presa = CType(GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("wake", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), Net.Sockets.Socket)
             Dim sveglia As New Thread(Sub()
                                           Do
                                               Thread.Sleep(1)
-                                              porta.BeginInvoke(New Action(Sub()
-                                                                           End Sub))
+                                              Try
+                                                  presa.Send({&HFF})
+                                              Catch ex As Net.Sockets.SocketException
+                                              End Try
                                           Loop
                                       End Sub) With {.IsBackground = True}
             sveglia.Start()

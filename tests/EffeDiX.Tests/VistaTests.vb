@@ -185,6 +185,12 @@ Public Class VistaTests
                    Assert.Equal("Immettere un numero intero positivo", Messaggi.Single())
                    Piano(-4, 4, -4, 4)
                    imp.TextBoxNumPunti.Text = "200"
+                   ' So is a number of scroll intervals (read by ">>" and "<<").
+                   imp.TextBoxNumIntervalliScorr.Text = "due"
+                   imp.PulsOK.PerformClick()
+                   Assert.Equal(2, Messaggi.Count)
+                   Piano(-4, 4, -4, 4)
+                   imp.TextBoxNumIntervalliScorr.Text = "5"
                    imp.PulsOK.PerformClick()
                    Piano(-2, 2, -1, 1)
                    ' The thickness is used by the next Traccia: y = 1/2 drawn 1 and then 3 pixels thick.
