@@ -27,16 +27,16 @@ Public Module Ui
         If porta Is Nothing Then
             Dim pronto As New ManualResetEvent(False)
             Dim t As New Thread(Sub()
-                                    porta = New Control()
-                                    porta.CreateControl()
-                                    Dim h = porta.Handle
-                                    Dim chiudi As New Windows.Forms.Timer With {.Interval = 100}
-                                    AddHandler chiudi.Tick, AddressOf ChiudiMessaggi
-                                    chiudi.Start()
-                                    ' An exception in a timer or paint event fails the test instead of
-                                    ' opening a modal exception window that nobody closes.
-                                    AddHandler Application.ThreadException, Sub(o, e) erroreCiclo = e.Exception
                                     Try
+                                        porta = New Control()
+                                        porta.CreateControl()
+                                        Dim h = porta.Handle
+                                        Dim chiudi As New Windows.Forms.Timer With {.Interval = 100}
+                                        AddHandler chiudi.Tick, AddressOf ChiudiMessaggi
+                                        chiudi.Start()
+                                        ' An exception in a timer or paint event fails the test instead of
+                                        ' opening a modal exception window that nobody closes.
+                                        AddHandler Application.ThreadException, Sub(o, e) erroreCiclo = e.Exception
                                         F.FrmGrafico.Show()
                                         cultura = Thread.CurrentThread.CurrentCulture
                                     Catch ex As Exception
