@@ -187,8 +187,9 @@ Public Class VistaTests
                    imp.TextBoxNumPunti.Text = "200"
                    ' So is a number of scroll intervals (read by ">>" and "<<").
                    imp.TextBoxNumIntervalliScorr.Text = "due"
+                   Messaggi.Clear()
                    imp.PulsOK.PerformClick()
-                   Assert.Equal(2, Messaggi.Count)
+                   Assert.Equal("Immettere un numero intero positivo", Messaggi.Single())
                    Piano(-4, 4, -4, 4)
                    imp.TextBoxNumIntervalliScorr.Text = "5"
                    imp.PulsOK.PerformClick()
