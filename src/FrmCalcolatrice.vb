@@ -34,7 +34,7 @@ Public Class FrmCalcolatrice
         If Not Errore_Parser > 0 Then
             TextBoxFunzione.Text = strTmp
             DataGridView1.Rows.Add(Format(CDbl(risValStr), formato))
-            If CheckBox1.Checked Then
+            If CheckBox1.Checked AndAlso Math.Abs(CDbl(risValStr)) < Long.MaxValue Then
                 Dim Frazione = Fraz(CDbl(risValStr), 1000000, 0.000001)
                 DataGridView1.Rows.Add(Frazione.Item1.ToString + "/" + Frazione.Item2.ToString)
             End If
