@@ -168,6 +168,7 @@ Public Class FrmCubicaRegressione
                 If .ShowDialog = Windows.Forms.DialogResult.OK Then
                     Dim obj As System.IO.FileStream
                     obj = New System.IO.FileStream(.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                    Try
                     Dim rd As System.IO.StreamReader
                     rd = New System.IO.StreamReader(obj)
                     DataGridView1.Rows.Clear()
@@ -183,7 +184,9 @@ Public Class FrmCubicaRegressione
                         DataGridView1.Rows.Add(val_x, val_y)
                     End While
 
-                    obj.Close()
+                    Finally
+                        obj.Close()
+                    End Try
                 End If
             End With
             TextBoxEquazione.Text = ""
