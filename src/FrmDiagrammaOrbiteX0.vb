@@ -93,7 +93,7 @@ Public Class FrmDiagrammaOrbiteX0
             Exit Sub
         Else
             valuta(stringa4, "1")
-            If Errore_Parser = 1 Then
+            If Errore_Parser > 0 Then
                 MsgBox("Errore di sintassi (parser) o errore nei dati", MsgBoxStyle.Exclamation)
                 TextBoxPasso.Focus()
                 Exit Sub
