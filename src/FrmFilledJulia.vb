@@ -195,9 +195,9 @@ Public Class FrmFilledJulia
         ' Each column is computed as xx1 + i * dx rather than by repeated addition, so rounding
         ' does not build up. This loop does not check continua: after ESC it still runs the
         ' remaining columns, which only skip their points.
-        Do While xx1 + i * dx <= xx2
+        Do While xx1 + i * dx <= xx2 And i <= n_celle
             j = 0
-            Do While yy1 + j * dy <= yy2 And continua
+            Do While yy1 + j * dy <= yy2 And j <= n_celle And continua
                 ' This lets the KeyDown handler set continua to False on ESC and lets the progress
                 ' bar repaint. PulsOk is disabled while this runs so the handler cannot start
                 ' again.
