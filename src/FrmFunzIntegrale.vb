@@ -71,6 +71,11 @@ Public Class FrmFunzIntegrale
             TextBox_n.Focus()
             Exit Sub
         End If
+        If CInt(n) < 1 Then
+            MsgBox("Il valore minimo per n è 1", MsgBoxStyle.Exclamation)
+            TextBox_n.Focus()
+            Exit Sub
+        End If
 
         c = TextBox_c.Text
         If InStr(c, "x") > 0 Then
