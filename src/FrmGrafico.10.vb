@@ -37,11 +37,10 @@ Partial Public Class FrmGrafico
                 ' A drawing that already has a file name is saved there. One that has never been
                 ' saved goes through the save dialog instead.
                 If NomeFileFDX <> "" Then
-                    Salva(NomeFileFDX)
-                    ApriFileFDX(PercorsoFileRecenti(i - 1))
+                    If Salva(NomeFileFDX) Then ApriFileFDX(PercorsoFileRecenti(i - 1))
                 Else
                     DialogoSalva()
-                    ApriFileFDX(PercorsoFileRecenti(i - 1))
+                    If Me.FileFDXSalvato Then ApriFileFDX(PercorsoFileRecenti(i - 1))
                 End If
 
             Else
