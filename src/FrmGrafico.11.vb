@@ -629,7 +629,7 @@ Errore: MsgBox(prompt:="File non accessibile." + ControlChars.NewLine + ControlC
     End Sub
 
     Private Sub PulsPunto_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PulsPunto.Click
-        ContextMenuStrip5.Show(PulsPunto, 0, PulsMax.Height)
+        ContextMenuStrip5.Show(PulsPunto, 0, PulsPunto.Height)
         ToolStripMenuItemPunto2.Text = "Punto di intersezione di due grafici" + ControlChars.NewLine + "Soluzione sistema"
         ToolStripMenuItemPunto3.Text = "Punto di intersezione" + ControlChars.NewLine + "circonferenza - grafico di funzione"
     End Sub
