@@ -68,7 +68,7 @@ Partial Public Class FrmGrafico
         ToolStripMenuItemIntDoppio3.Text = "Integrale doppio su dominio D" & vbCrLf & "descritto in coordinate polari"
         ToolStripMenuItemIntDoppio4.Text = "Integrale doppio su settore D" & vbCrLf & "di dominio ellittico"
         ToolStripMenuItemIntDoppio5.Text = "Integrale doppio su dominio D" & vbCrLf & "il cui bordo è una curva chiusa" & vbCrLf & "parametrica"
-        ContextMenuStrip6.Show(CType(PulsIntDoppio, Control), 0, PulsVet.Height)
+        ContextMenuStrip6.Show(CType(PulsIntDoppio, Control), 0, PulsIntDoppio.Height)
     End Sub
 
     Private Sub ToolStripMenuItemIntDoppio1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItemIntDoppio1.Click
