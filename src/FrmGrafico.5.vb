@@ -90,8 +90,8 @@ Partial Public Class FrmGrafico
                     'se richiesto intervengo sullo scorrimento per renderlo continuo
                     If AltScorrimento Then
                         ' On a stop, x1 and x2 keep the sub-steps already applied, Tx is set from
-                        ' this rounded product, and the full tx_TOT below is skipped.
-                        Tx = CInt(Tx + i * disc / NumSottoInter)
+                        ' this rounded count, and the full tx_TOT below is skipped.
+                        Tx = CInt(Tx + i / NumSottoInter)
                         Exit Sub
                     End If
                 Next
@@ -116,7 +116,7 @@ Partial Public Class FrmGrafico
                         Pausa(CSng(DurataPausa / 200))
                         'se richiesto intervengo sullo scorrimento per renderlo continuo
                         If AltScorrimento Then
-                            Tx = CInt(Tx + i * disc / NumSottoInter)
+                            Tx = CInt(Tx + i / NumSottoInter)
                             Exit Sub
                         End If
                     Next
@@ -135,7 +135,7 @@ Partial Public Class FrmGrafico
                         Pausa(CSng(DurataPausa / 200))
                         'se richiesto intervengo sullo scorrimento per renderlo continuo
                         If AltScorrimento Then
-                            Tx = CInt(Tx + i * disc / NumSottoInter)
+                            Tx = CInt(Tx + i / NumSottoInter)
                             Exit Sub
                         End If
                     Next
@@ -183,7 +183,7 @@ Partial Public Class FrmGrafico
                     Pausa(CSng(DurataPausa / 200))
                     'se richiesto intervengo sullo scorrimento per renderlo continuo
                     If AltScorrimento Then
-                        Tx = CInt(Tx + -i * disc / NumSottoInter)
+                        Tx = CInt(Tx + -i / NumSottoInter)
                         Exit Sub
                     End If
                 Next
@@ -206,7 +206,7 @@ Partial Public Class FrmGrafico
                         Pausa(CSng(DurataPausa / 200))
                         'se richiesto intervengo sullo scorrimento per renderlo continuo
                         If AltScorrimento Then
-                            Tx = CInt(Tx + -i * disc / NumSottoInter)
+                            Tx = CInt(Tx + -i / NumSottoInter)
                             Exit Sub
                         End If
                     Next
@@ -224,7 +224,7 @@ Partial Public Class FrmGrafico
                         Pausa(CSng(DurataPausa / 200))
                         'se richiesto intervengo sullo scorrimento per renderlo continuo
                         If AltScorrimento Then
-                            Tx = CInt(Tx + -i * disc / NumSottoInter)
+                            Tx = CInt(Tx + -i / NumSottoInter)
                             Exit Sub
                         End If
                     Next
@@ -277,7 +277,7 @@ Partial Public Class FrmGrafico
     ''' </summary>
     Private Sub PulsTracciaSel_Click(sender As Object, e As EventArgs) Handles PulsTracciaSel.Click, ListBoxOggetti.MouseDoubleClick
         'se il numero dei grafici è maggiore di 0
-        If cont_grafici > 0 Then
+        If cont_grafici > 0 AndAlso ListBoxOggetti.SelectedIndex > -1 Then
             'numero dell'elemento selezionato
             Dim k As Integer = ListBoxOggetti.SelectedIndex
             'associo le proprietà dell'oggetto al datagrid
