@@ -191,11 +191,10 @@ Partial Public Class FrmGrafico
                 RipristinaCondizioniIniziali(0)
             ElseIf risp <> MsgBoxResult.Cancel Then
                 If NomeFileFDX <> "" Then
-                    Salva(NomeFileFDX)
-                    RipristinaCondizioniIniziali(0)
+                    If Salva(NomeFileFDX) Then RipristinaCondizioniIniziali(0)
                 Else
                     DialogoSalva()
-                    RipristinaCondizioniIniziali(0)
+                    If FileFDXSalvato Then RipristinaCondizioniIniziali(0)
                 End If
             End If
         Else
@@ -300,11 +299,10 @@ Partial Public Class FrmGrafico
                 RipristinaCondizioniIniziali(1)
             ElseIf risp <> MsgBoxResult.Cancel Then
                 If NomeFileFDX <> "" Then
-                    Salva(NomeFileFDX)
-                    RipristinaCondizioniIniziali(1)
+                    If Salva(NomeFileFDX) Then RipristinaCondizioniIniziali(1)
                 Else
                     DialogoSalva()
-                    RipristinaCondizioniIniziali(1)
+                    If FileFDXSalvato Then RipristinaCondizioniIniziali(1)
                 End If
             End If
         Else
@@ -325,11 +323,10 @@ Partial Public Class FrmGrafico
                 DialogoApri()
             ElseIf risp <> MsgBoxResult.Cancel Then
                 If NomeFileFDX <> "" Then
-                    Salva(NomeFileFDX)
-                    DialogoApri()
+                    If Salva(NomeFileFDX) Then DialogoApri()
                 Else
                     DialogoSalva()
-                    DialogoApri()
+                    If FileFDXSalvato Then DialogoApri()
                 End If
             End If
         Else
@@ -340,7 +337,7 @@ Partial Public Class FrmGrafico
     Private Sub DialogoApri()
         SliderTopMostFalse()
         With OpenFileDialog1
-            .Filter = "*.fdx|"
+            .Filter = "*.fdx|*.fdx"
             ' With RestoreDirectory set to False, the folder picked here becomes the starting
             ' folder of the next dialog.
             .RestoreDirectory = False
