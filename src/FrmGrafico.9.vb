@@ -41,6 +41,7 @@ Partial Public Class FrmGrafico
             ' The header line must be the one Salva writes, "<EffeDiX *8.0>"; characters 11 to 13
             ' are "8.0", so only format 8 loads. The format number is separate from versione.
             If CSng(Parser.preprocessa(Mid(riga, 11, 3))) <> 8 Then
+                mystream.Close()
                 MsgBox("File non compatibile con questa versione di EffediX", MsgBoxStyle.Exclamation)
                 RipristinaCondizioniIniziali(0)
                 Return False
@@ -307,10 +308,11 @@ Partial Public Class FrmGrafico
     End Function
 
     Public Function Salva(ByVal nomefile As String) As Boolean
+        Dim mystream As FileStream = Nothing
         Try
             ' FileMode.Create truncates an existing file, so a failure partway through leaves a
             ' partial file.
-            Dim mystream As New FileStream(nomefile, FileMode.Create, FileAccess.Write)
+            mystream = New FileStream(nomefile, FileMode.Create, FileAccess.Write)
             Dim mystreamwriter As New StreamWriter(mystream)
 
             Dim cont As Integer
@@ -408,7 +410,14 @@ Partial Public Class FrmGrafico
             NomeFileFDX = nomefile
             AggiungiFileRecente(nomefile)
             Me.Text = "EffeDiX 9 - " & Mid(nomefile, InStrRev(nomefile, "\") + 1)
+            Return True
         Catch ex As Exception
+            If mystream IsNot Nothing Then
+                Try
+                    mystream.Close()
+                Catch
+                End Try
+            End If
             MsgBox("Impossibile salvare il file" & vbCrLf & "(" & ex.Message & ")", MsgBoxStyle.Critical)
         End Try
     End Function
@@ -417,8 +426,7 @@ Partial Public Class FrmGrafico
         ' An empty NomeFileFDX means the project has never been saved or loaded, so the user is
         ' asked for a name.
         If NomeFileFDX <> "" Then
-            Salva(NomeFileFDX)
-            FileFDXSalvato = True
+            If Salva(NomeFileFDX) Then FileFDXSalvato = True
         Else
             DialogoSalva()
         End If
@@ -429,13 +437,12 @@ Partial Public Class FrmGrafico
         ' whether or not the user confirms.
         SliderTopMostFalse()
         With SaveFileDialog1
-            .Filter = "*.fdx|"
+            .Filter = "*.fdx|*.fdx"
             .RestoreDirectory = False
             .DefaultExt = "fdx"
             .FileName = NomeFileFDX
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
-                Salva(.FileName)
-                FileFDXSalvato = True
+                If Salva(.FileName) Then FileFDXSalvato = True
             End If
         End With
         SliderTopMostTrue()
