@@ -13,7 +13,7 @@ Public Class FrmGraficoDispersione
 
         ' Rows.Count includes the blank new-entry row at the bottom, which is why both loops stop
         ' at n - 2.
-        If n > 15002 Then
+        If n > 15001 Then
             MsgBox("Sono state inserite più di 15000 coppie di dati", 48)
             Exit Sub
         End If
@@ -120,7 +120,7 @@ Public Class FrmGraficoDispersione
                 Dim scelta As DialogResult = .ShowDialog()  '22.05.09
                 If scelta = Windows.Forms.DialogResult.OK Then
 
-                    Dim myStream As New System.IO.FileStream(.FileName, IO.FileMode.Open, IO.FileAccess.Read)
+                    Using myStream As New System.IO.FileStream(.FileName, IO.FileMode.Open, IO.FileAccess.Read)
 
                     Dim sr As New System.IO.StreamReader(myStream)
 
@@ -139,8 +139,8 @@ Public Class FrmGraficoDispersione
 
                         testo = sr.ReadLine()
                         ' A line without a tab gives pos = 0, and Mid with length -1 throws.
-                        ' Control then reaches the Catch, which clears the whole table, appended
-                        ' rows included.
+                        ' Control then reaches the Catch, which clears the table unless
+                        ' merging.
                         pos = InStr(testo, tabt)
                         x = Mid(testo, 1, pos - 1)
                         y = Mid(testo, pos + 1)
@@ -148,13 +148,15 @@ Public Class FrmGraficoDispersione
 
                     Loop
 
-                    myStream.Close()
+                    End Using
 
                 End If
             End With
         Catch ex As Exception
-            ' Any read or parse failure empties the table, even when merging.
-            DataGridView1.Rows.Clear()
+            ' Any read or parse failure empties the table, except when merging.
+            If tipo = "NoUnione" Then
+                DataGridView1.Rows.Clear()
+            End If
             MsgBox("Questo file non può essere letto da EffeDiX" & vbCrLf & _
             "(il formato del file non è compatibile oppure il file è utilizzato da un altro programma)", 48)
         End Try
@@ -307,7 +309,7 @@ Public Class FrmGraficoDispersione
                 For i = 0 To num_righe - 1
                     If .Item(2, i).Value = True Then
 
-                        sw.WriteLine(.Item(0, i).Value.ToString + Chr(9) + .Item(1, i).Value.ToString)
+                        sw.WriteLine(Convert.ToString(.Item(0, i).Value) & Chr(9) & Convert.ToString(.Item(1, i).Value))
 
                     End If
                 Next
