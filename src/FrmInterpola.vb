@@ -264,8 +264,8 @@ Public Class FrmInterpola
                 .FileName = ""
                 If .ShowDialog = Windows.Forms.DialogResult.OK Then
 
-                    Dim fs As New System.IO.FileStream(.FileName, IO.FileMode.Open, IO.FileAccess.Read)
-                    Dim r As New System.IO.StreamReader(fs)
+                    Using fs As New System.IO.FileStream(.FileName, IO.FileMode.Open, IO.FileAccess.Read)
+                    Using r As New System.IO.StreamReader(fs)
                     ' Read data in
                     Dim readLine As String
                     ' Import replaces the grid contents. On any failure the Catch clears the grid
@@ -285,6 +285,8 @@ Public Class FrmInterpola
                     Loop
 
                     fs.Close()
+                    End Using
+                    End Using
                 End If
             End With
         Catch Ex As Exception
