@@ -397,7 +397,7 @@ Public Class FrmInterpolaFunzione
         Percorso = My.Application.Info.DirectoryPath
         ' Any failure of Shell jumps to the message below.
         On Error GoTo errore
-        Shell("C:\Windows\explorer.exe " & Percorso & "\Info_interpolazione.pdf", vbMaximizedFocus)
+        Shell("C:\Windows\explorer.exe """ & Percorso & "\Info_interpolazione.pdf""", vbMaximizedFocus)
         GoTo fine
 errore:
         MsgBox("File non accessibile." & vbCrLf & vbCrLf &
