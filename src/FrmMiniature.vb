@@ -40,6 +40,11 @@ Public Class FrmMiniature
         ' control.
         G.Clear(SystemColors.Control)
 
+        For i As Integer = Panel1.Controls.Count - 1 To 0 Step -1
+            Dim PBoxVecchia As PictureBox = TryCast(Panel1.Controls(i), PictureBox)
+            If PBoxVecchia IsNot Nothing AndAlso PBoxVecchia.Image IsNot Nothing Then PBoxVecchia.Image.Dispose()
+            Panel1.Controls(i).Dispose()
+        Next
         Panel1.Controls.Clear()
         Invalidate()
         Ix = InStrRev(FrmGrafico.CartellaMiniature, "\")
@@ -113,6 +118,7 @@ L0:
         Application.DoEvents()
         ' Drawing through CreateGraphics is not kept by the panel. Any repaint or scroll erases
         ' it, which is why callers redraw after scrolling and after each rebuild.
+        If G IsNot Nothing Then G.Dispose()
         G = Panel1.CreateGraphics
         rect.Width = PictureWidth + 2
         rect.Height = PictureWidth + 2
@@ -174,6 +180,7 @@ L0:
 
         If e.Clicks = 2 Then
             FrmMostraImmagineAperto = True
+            If FrmMostraImmagine.PictureBox1.Image IsNot Nothing Then FrmMostraImmagine.PictureBox1.Image.Dispose()
 
             FileAperto = sender.Tag
 
@@ -326,10 +333,16 @@ L0:
         For Each foundFile As String In Directory.GetFiles(FrmGrafico.CartellaMiniature)
             ' Only .txt and .png files are deleted, matched case-insensitively. Other files in the
             ' folder stay.
-            If Strings.Right(foundFile, 3).ToLower = "txt" Or Strings.Right(foundFile, 3).ToLower = "png" Then My.Computer.FileSystem.DeleteFile(foundFile)
+            ' A file still locked by the viewer stays.
+            If Strings.Right(foundFile, 3).ToLower = "txt" Or Strings.Right(foundFile, 3).ToLower = "png" Then
+                Try
+                    My.Computer.FileSystem.DeleteFile(foundFile)
+                Catch ex As IOException
+                End Try
+            End If
         Next
 
-        ' No thumbnail remains, so both indexes go back to "none".
+        ' The thumbnails are rebuilt with nothing selected, so both indexes go back to "none".
         IndicePBoxSel = -1 : IndicePBoxSelPrec = -1
         MostraMiniature(1)
 
