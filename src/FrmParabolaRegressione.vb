@@ -102,6 +102,10 @@ Public Class FrmParabolaRegressione
         Next
 
         Dim DescrCoefA, DescrCoefB, DescrCoefC As String
+        If (somma_x2 * (somma_x6 * somma_x10 - somma_x7 * somma_x9) + somma_x3 * (somma_x7 * somma_x8 - somma_x5 * somma_x10) + somma_x4 * (somma_x5 * somma_x9 - somma_x6 * somma_x8)) = 0 Then
+            MsgBox("Impossibile procedere", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
         ' Cramer's rule on the normal equations; the shared denominator is the determinant of that
         ' matrix. For (0,1), (1,2), (2,5) the sums are N=3, Σx=3, Σx²=5, Σx³=9, Σx⁴=17, Σy=8,
         ' Σxy=12, Σx²y=22, giving determinant 4 and a=1, b=0, c=1.
@@ -173,6 +177,7 @@ Public Class FrmParabolaRegressione
                     Dim file1 As FileStream
                     file1 = New FileStream(.FileName, FileMode.Open, FileAccess.Read)
                     Dim read1 As New StreamReader(file1)
+                    Try
                     Dim car As String
                     ' The grid is cleared before reading, so a failed import leaves it empty
                     ' rather than mixed.
@@ -189,7 +194,10 @@ Public Class FrmParabolaRegressione
                         'inserisco nella tabella e incremento la riga di inserimento
                         DataGridView1.Rows.Add(nome, valore)
                     End While
-                    file1.Close()
+                    Finally
+                        read1.Close()
+                        file1.Close()
+                    End Try
                 End If
             End With
 
