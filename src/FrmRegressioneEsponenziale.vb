@@ -177,7 +177,7 @@ Public Class FrmRegressioneEsponenziale
                 .RestoreDirectory = False
                 .DefaultExt = "txt"
                 If (.ShowDialog() = DialogResult.OK) Then
-                    Dim fstream As New System.IO.FileStream(.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                    Using fstream As New System.IO.FileStream(.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
                     Dim leggivalore As New System.IO.StreamReader(fstream)
                     Dim testo As String
                     Dim stringa1, stringa2 As String
@@ -195,6 +195,7 @@ Public Class FrmRegressioneEsponenziale
                         DataGridView1.Rows.Add(stringa1, stringa2)
                     Loop
                     fstream.Close()
+                    End Using
                 End If
             End With
             TextBoxEquazione.Text = ""
@@ -243,7 +244,8 @@ Public Class FrmRegressioneEsponenziale
             SaveFileDialog1.RestoreDirectory = False
             SaveFileDialog1.DefaultExt = "txt"
             If (SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK) Then
-                Dim fstream As New System.IO.FileStream(SaveFileDialog1.FileName, IO.FileMode.Create, IO.FileAccess.Write)
+                Try
+                Using fstream As New System.IO.FileStream(SaveFileDialog1.FileName, IO.FileMode.Create, IO.FileAccess.Write)
                 Dim scrivivalore As New System.IO.StreamWriter(fstream)
                 ' Stops at RowCount-2 to skip the new-entry row; x and y are joined by a tab, the
                 ' format that PulsImporta_Click reads back.
@@ -252,6 +254,10 @@ Public Class FrmRegressioneEsponenziale
                 Next
                 scrivivalore.Flush()
                 fstream.Close()
+                End Using
+                Catch exc As Exception
+                    MsgBox("Impossibile salvare il file" & vbCrLf & "(il file potrebbe essere utilizzato da un altro programma)", MsgBoxStyle.Exclamation)
+                End Try
             End If
         End With
     End Sub
