@@ -222,6 +222,7 @@ Public Class FrmRegressioneFunzionePotenza
 
                     Dim fin As New System.IO.FileStream(.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
                     Dim Lett As New System.IO.StreamReader(fin)
+                    Try
 
                     DataGridView1.Rows.Clear()
                     Dim x, y As String
@@ -237,7 +238,9 @@ Public Class FrmRegressioneFunzionePotenza
                         y = Mid(s, p + 1)
                         DataGridView1.Rows.Add(x, y)
                     End While
-                    fin.Close()
+                    Finally
+                        fin.Close()
+                    End Try
                 End If
 
                 TextBoxEquazione.Text = ""
