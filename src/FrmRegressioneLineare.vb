@@ -5,7 +5,7 @@ Public Class FrmRegressioneLineare
         Dim ss, ss1, ss2, ss0, strvisual, ss_scarti, ss3, ss_baric, ss4 As String
         Dim num_riga As Integer
         num_riga = DataGridView1.Rows.Count
-        If num_riga > 2000 Then
+        If num_riga - 1 > 2000 Then
             MsgBox("Sono state inserite più di 2000 coppie di dati", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
@@ -165,7 +165,7 @@ Public Class FrmRegressioneLineare
     End Sub
 
     Private Sub PulsImporta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PulsImporta.Click
-        Dim filestr As IO.FileStream
+        Dim filestr As IO.FileStream = Nothing
         Dim filereader As IO.StreamReader
         Dim ss As String
         Dim x, y As String
@@ -197,6 +197,7 @@ Public Class FrmRegressioneLineare
             End With
             TextBoxEquazione.Text = ""
         Catch ex As Exception
+            If filestr IsNot Nothing Then filestr.Close()
             DataGridView1.Rows.Clear()
             MsgBox("Questo file non può essere letto da EffeDiX" + CStr(vbCrLf) + "(il formato del file non è compatibile oppure il file è utilizzato da un altro programma)", MsgBoxStyle.Exclamation)
         End Try
