@@ -5,6 +5,7 @@ Public Class FrmRotore
 
     Private Sub PulsOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PulsOk.Click
 
+        Label7.Enabled = False
         f_str = TextBox_f.Text
         f_str = Parser.Da_minuscolo_a_maiuscolo(f_str)
         Dim risultato As String
@@ -272,6 +273,11 @@ Public Class FrmRotore
             ProgressBar1.Maximum = CInt((n + 1) ^ 2)
 
             continua = True
+            PulsOk.Enabled = False
+            RadioButton1.Enabled = False
+            RadioButton2.Enabled = False
+            RadioButton4.Enabled = False
+            RadioButton5.Enabled = False
             FrmGraficoDispersione.ControlBox = False
             FrmGraficoDispersione.DataGridView1.Rows.Clear()
             For p = 0 To n
@@ -301,8 +307,8 @@ Public Class FrmRotore
                         End If
 
                         ProgressBar1.Value += 1
-                        System.Windows.Forms.Application.DoEvents()
                     End If
+                    System.Windows.Forms.Application.DoEvents()
 
                     ' Exit For leaves only the inner loop; continua = False stops the outer loop
                     ' on its next pass.
@@ -338,6 +344,11 @@ Public Class FrmRotore
             MotoreGrafico.cont_grafici = MotoreGrafico.cont_grafici + 1
 
             FrmGraficoDispersione.ControlBox = True
+            PulsOk.Enabled = True
+            RadioButton1.Enabled = True
+            RadioButton2.Enabled = True
+            RadioButton4.Enabled = True
+            RadioButton5.Enabled = True
             FrmGraficoDispersione.CheckBox1.Checked = True
             FrmGraficoDispersione.RadioButton1.Checked = False
             MotoreGrafico.raggio_punto = 1
