@@ -20,11 +20,29 @@ Public Class FrmSelezionaNodi
             ' it lies within half of |inc| of it.
             b = FrmTabellaEDOPrimoOrd.DataGridView1.Rows.Count
             s = Preprocessa(FrmTabellaEDOPrimoOrd.TextBox_e.Text)
-            inc = CDbl(Valuta(s, "1"))
+            If s = "" Then
+                Msg1Preprocessore()
+                Exit Sub
+            End If
+            s = Valuta(s, "1")
+            If Errore_Parser > 0 Then
+                MsgBox("Errore di sintassi (parser) o errore nei dati", MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
+            inc = CDbl(s)
         ElseIf tabella = 2 Then
             b = FrmTabellaEdoSecondoOrd.DataGridView1.Rows.Count
             s = Preprocessa(FrmTabellaEdoSecondoOrd.TextBox_e.Text)
-            inc = CDbl(Valuta(s, "1"))
+            If s = "" Then
+                Msg1Preprocessore()
+                Exit Sub
+            End If
+            s = Valuta(s, "1")
+            If Errore_Parser > 0 Then
+                MsgBox("Errore di sintassi (parser) o errore nei dati", MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
+            inc = CDbl(s)
         Else
             b = FrmGraficoDispersione.DataGridView1.Rows.Count
             inc = 0.01
