@@ -345,8 +345,8 @@ Public Class FrmSistemaAlgebrico
 
                 ' A root is kept only if it converged, lies inside the closed rectangle and is
                 ' new. Roots reached from seeds inside R but lying outside it are discarded.
-                If ok AndAlso xSol >= xmin AndAlso xSol <= xmax AndAlso
-               ySol >= ymin AndAlso ySol <= ymax AndAlso
+                If ok AndAlso xSol >= Math.Min(xmin, xmax) AndAlso xSol <= Math.Max(xmin, xmax) AndAlso
+               ySol >= Math.Min(ymin, ymax) AndAlso ySol <= Math.Max(ymin, ymax) AndAlso
                Not SoluzioneGiaTrovata(xSol, ySol) Then
 
                     soluzioni.Add((xSol, ySol))
