@@ -8,7 +8,7 @@ Public Class FrmSpline
             ' The count includes the empty new-entry row at the bottom, so data rows are 0 to n-2.
             ' n < 4 means fewer than three pairs.
             n = .Rows.Count
-            If n > 2000 Then
+            If n > 2001 Then
                 MsgBox("Sono state inserite più di 2000 coppie di dati", 48)
                 Exit Sub
             End If
@@ -118,6 +118,7 @@ Public Class FrmSpline
                     Dim fs As IO.FileStream
                     Dim sr As IO.StreamReader
                     fs = New IO.FileStream(.FileName, IO.FileMode.Open, IO.FileAccess.Read)
+                    Try
                     sr = New IO.StreamReader(fs)
                     ' The grid is cleared before reading, and cleared again on any error, so a
                     ' failed import leaves it empty.
@@ -134,7 +135,9 @@ Public Class FrmSpline
                         s2 = Mid(s, k + 1)
                         DataGridView1.Rows.Add(s1, s2)
                     Loop
+                    Finally
                     fs.Close()
+                    End Try
                 End If
             End With
         Catch ex As Exception
