@@ -136,13 +136,13 @@ Public Class FrmTabella
 
         ' CInt rounds to nearest. Min -4, max 4, step 0.1 gives 80 steps and 81 rows with both
         ' ends included. A ratio of 80.6 gives 81, so the last x can pass max by up to half a
-        ' step. A ratio beyond Integer range throws here.
-        nPasso = CInt((max - min) / passo)
-        If nPasso > 100000 Then
+        ' step. The limit is checked on the rounded ratio before conversion to Integer.
+        If Math.Round((max - min) / passo) > 100000 Then
             MsgBox("La tabella contiene più di 100000 righe", MsgBoxStyle.Exclamation)
             Me.TextBoxPasso.Focus()
             Exit Sub
         End If
+        nPasso = CInt((max - min) / passo)
         '
         '###############################################################################
         '
