@@ -631,6 +631,8 @@ Public Class FrmTabellaCurvaIntegrale
             ' InseriscePer2. The components are f and g at the row's point, drawn unscaled (K=1).
             stringafunz = TextBox_a.Text   ' x
             stringafunz1 = TextBox_b.Text  ' y
+            stringafunz = Parser.Da_minuscolo_a_maiuscolo(stringafunz)  ' Rende maiuscole eventuali lettere minuscole
+            stringafunz1 = Parser.Da_minuscolo_a_maiuscolo(stringafunz1)
 
             ' Sostituzione dei parametri
             With FrmDefFunz.DataGridParametri
@@ -654,7 +656,9 @@ Public Class FrmTabellaCurvaIntegrale
             stringafunz = Parser.InseriscePer2(stringafunz)
             stringafunz1 = Parser.InseriscePer2(stringafunz1)
             stringafunz = Parser.valuta(stringafunz, CStr(1))
+            If (Parser.Errore_Parser > 0) Then Exit Sub
             stringafunz1 = Parser.valuta(stringafunz1, CStr(1))
+            If (Parser.Errore_Parser > 0) Then Exit Sub
 
             ' Stringa da inserire nella lista degli oggetti
             ' ------------------------------------------------
