@@ -83,7 +83,7 @@ Public Class FrmTabellaDerivata
             MsgBox("Il passo deve essere positivo", MsgBoxStyle.Exclamation) : TextBoxPasso.Focus() : Exit Sub
         End If
         '-----------------------------------------------------------------
-        riga = (xmax - xmin) / passo
+        riga = Math.Min((xmax - xmin) / passo, 100001)
         ' A tiny step would give a very large table, so the row count is capped.
         If riga > 100000 Then
             MsgBox("La tabella contiene più di 100000 righe", MsgBoxStyle.Exclamation) : TextBoxPasso.Focus() : Exit Sub 'Capita ad esempio se passo troppo piccolo
