@@ -132,7 +132,7 @@ Public Class FrmTabellaDerivataSeconda
 
         '----------------------------------------------------
 
-        Num_Passi = Convert.ToInt32((max - min) / pass)     'numero di righe della tabella
+        If (max - min) / pass > Integer.MaxValue Then Num_Passi = Integer.MaxValue Else Num_Passi = Convert.ToInt32((max - min) / pass) 'numero di righe della tabella
         ' The loop runs 0 To Num_Passi, which gives Num_Passi + 1 rows (-4..4 with step 0,1 gives
         ' 80 steps, 81 rows). Convert.ToInt32 rounds the ratio, so the last x can fall short of
         ' Max or go past it.
@@ -241,6 +241,7 @@ Public Class FrmTabellaDerivataSeconda
             sz = Format(CDbl(sz), "0.######")               'formatta il risultato con 6 cifre decimali (come stringa)
 
             C = DataGridView1.CurrentRow.DefaultCellStyle.BackColor  'prende il colore della funzione
+            If C.IsEmpty Then C = DataGridView1.CurrentRow.DefaultCellStyle.ForeColor
             ' Rows where f'' rounds to zero are white, and their point is drawn in black instead.
             If C = Color.White Then C = Color.Black
             If FrmImpostazioni.CheckBoxRendering.Checked = True Then black = 1 Else black = 0
