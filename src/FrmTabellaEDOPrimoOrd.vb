@@ -219,7 +219,7 @@ Public Class FrmTabellaEDOPrimoOrd
         ast_per = "1"
 
         x0 = valuta(item_x0, ast_per)
-        y0 = valuta(item_y0, ast_per)
+        If Errore_Parser <= 0 Then y0 = valuta(item_y0, ast_per)
 
         If Errore_Parser <= 0 Then
 
@@ -396,12 +396,16 @@ Public Class FrmTabellaEDOPrimoOrd
                         Label8.Text = "Errore parser: " & Errore_Parser.ToString()
                 End Select
             End If
+        Else
+            Label8.ForeColor = Color.Red
+            Label8.Text = "Errore parser: " & Errore_Parser.ToString()
+            MsgBox("Errore di sintassi (parser) o errore nei dati", vbExclamation)
         End If
 
     End Sub
     Private Sub CopiaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopiaToolStripMenuItem.Click
 
-        If DataGridView1.RowCount <> 0 Then
+        If DataGridView1.RowCount <> 0 AndAlso DataGridView1.SelectedCells.Count > 0 AndAlso DataGridView1.SelectedCells(0).Value IsNot Nothing Then
             ' MultiSelect is off, so the selection holds at most one cell.
             Clipboard.SetText(DataGridView1.SelectedCells(0).Value)
         End If
