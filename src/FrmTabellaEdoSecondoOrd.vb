@@ -232,7 +232,9 @@ Public Class FrmTabellaEdoSecondoOrd
         'Valuta le tre condizioni iniziali (x0, y(x0), y'(x0) )
         '------------------------------------------------------
         x0 = valuta(x0_temp, "1")     'Assegna il parametro di t (x0) al relativo campo
+        If Errore_Parser > 0 Then Exit Sub
         y0 = valuta(y0_temp, "1")     'Assegna il parametro di y(t) (y0) al relativo campo
+        If Errore_Parser > 0 Then Exit Sub
         yp0 = valuta(yp0_temp, "1")    'Assegna il parametro di y'(t) (yp0) al relativo campo
         ' Parser errors on the initial conditions end the run without a message and with an empty
         ' table.
@@ -439,7 +441,7 @@ Public Class FrmTabellaEdoSecondoOrd
     End Sub
 
     Private Sub CopiaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopiaToolStripMenuItem.Click
-        If DataGridView1.RowCount = 0 Then Exit Sub
+        If DataGridView1.RowCount = 0 OrElse DataGridView1.SelectedCells.Count = 0 OrElse DataGridView1.SelectedCells(0).Value Is Nothing Then Exit Sub
         ' MultiSelect is off, so at most one cell is selected, and its value is copied as shown.
         Clipboard.SetText(DataGridView1.SelectedCells(0).Value)
     End Sub
