@@ -94,6 +94,11 @@ Public Class FrmTabellaOrbita1D
         n0 = 0
 
         DataGridView1.Rows.Add(0, fX0) 'valore (indice di iterazione), f(0) = x0
+        If fX0 = "Non def." Then
+            DataGridView1.Rows(0).DefaultCellStyle.ForeColor = Color.Red
+            TextBoxRipetuto.Text = "?"
+            Exit Sub
+        End If
         ' x0 is stored unrounded, while later entries are rounded to the chosen decimals.
         vett.Add(CType(fX0, Double)) 'memorizza nuova entrata
         For i = 1 To nIterazioni 'ciclo sull'indice di iterazione i-esimo
