@@ -128,14 +128,14 @@ Public Class FrmTabellaSommeRiemann
 
         'Num. max somme visualizzate
         nMax = TextBoxM.Text
-        If Not utilità.ValidaNumeroInteroPositivo(nMax) Then
+        If CheckBox1.Checked AndAlso Not utilità.ValidaNumeroInteroPositivo(nMax) Then
             TextBoxM.Focus()
             GoTo fine
         End If
 
         ' This check keeps j at 1 or more; with nMax > nn the loop would start at n ≤ 0 and divide
         ' the interval by zero or a negative count.
-        If CInt(nn) < CInt(nMax) Then
+        If CheckBox1.Checked AndAlso CInt(nn) < CInt(nMax) Then
             MsgBox("Deve essere n ≤ nMax", MsgBoxStyle.Exclamation)
             TextBoxM.Focus()
             GoTo fine
@@ -169,6 +169,8 @@ Public Class FrmTabellaSommeRiemann
 
         ' Set before the long computation.
         Cursor.Current = Cursors.WaitCursor
+        ' DoEvents below lets clicks through, so OK stays disabled until the table is done.
+        PulsOk.Enabled = False
         ' With the box checked only the last nMax counts are computed, starting at j = nn - nMax +
         ' 1; e.g. nn = 100, nMax = 3 gives rows 98, 99, 100. Unchecked, every count from 1 to nn
         ' is computed.
@@ -275,6 +277,7 @@ Public Class FrmTabellaSommeRiemann
         Next n
 ' Every validation failure, and Esc, jumps here. Rows already added stay in the table.
 fine:
+        PulsOk.Enabled = True
     End Sub
 
     Private Sub CopiaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopiaToolStripMenuItem.Click
@@ -316,8 +319,8 @@ fine:
     End Sub
 
     ''' <summary>
-    ''' TextBoxM only matters when the last n sums are shown. It is still validated at OK even while
-    ''' disabled.
+    ''' TextBoxM only matters when the last n sums are shown. It is validated at OK only while
+    ''' enabled.
     ''' </summary>
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
         If CheckBox1.Checked = True Then
