@@ -233,7 +233,7 @@ salta:
                 .FileName = ""
 
                 If .ShowDialog() = DialogResult.OK Then
-                    Dim fs As New FileStream(.FileName, FileMode.Open, FileAccess.Read)
+                    Using fs As New FileStream(.FileName, FileMode.Open, FileAccess.Read)
                     Dim sr As New StreamReader(fs)
                     c = vbTab
 
@@ -248,6 +248,7 @@ salta:
                         DataGridView1.Rows.Add(x, y)
                     Loop
                     fs.Close()
+                    End Using
 
                 End If
 
@@ -263,7 +264,8 @@ salta:
             CheckBox3.Enabled = False
             TextBoxNomeFile.Text = EstraeNomeFile(OpenFileDialog1.FileName)
         Catch ex As Exception
-            FrmGraficoDispersione.DataGridView1.Rows.Clear()
+            DataGridView1.Rows.Clear()
+            file_importato = False
             MsgBox("Questo file non può essere letto da EffeDiX" & vbCrLf & "(il formato del file non è compatibile oppure il file è utilizzato da un altro programma)", MsgBoxStyle.Exclamation)
         End Try
 
