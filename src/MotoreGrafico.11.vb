@@ -33,6 +33,8 @@ Partial Module MotoreGrafico
         ' Nothing is drawn when [e1, e2] lies wholly outside [x1, x2]; otherwise the interval is
         ' clipped to it.
         If (e1 > x2) Or (e2 < x1) Then
+            penna1.Dispose()
+            penna2.Dispose()
             Exit Sub
         End If
         If x1 > e1 Then
@@ -144,6 +146,8 @@ Partial Module MotoreGrafico
                 TracciaPunto(e1, a * e1 ^ 3 + b * e1 ^ 2 + c * e1 + d, raggio, Color.Red, rendering)
             End If
         End With
+        penna1.Dispose()
+        penna2.Dispose()
         FrmGrafico.PictureBox1.Image = ImBitMap
     End Sub
 
@@ -172,6 +176,7 @@ Partial Module MotoreGrafico
             separatore = InStr(posizione, Dati, ";", CompareMethod.Binary)
             ultimo = ultimo + 1
         Loop
+        If ultimo = 0 Then Exit Sub
 
         ' The end value is read once, before ultimo is reset, so the loop visits each pair of
         ' neighbours. When it ends, ultimo is the index of the last point, which the block after
