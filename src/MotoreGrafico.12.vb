@@ -35,7 +35,7 @@ Partial Module MotoreGrafico
         sumn = l1
 
 
-        For i = 0 To sumn
+        For i = 0 To sumn - 1
             DatiXorig(i) = DatiX(i)
             DatiYorig(i) = DatiY(i)
         Next
