@@ -161,6 +161,11 @@ Partial Module MotoreGrafico
         FrmGrafico.PictureBox1.Image = ImBitMap
 
 uscita:
+        MiaBrush.Dispose()
+        mioSfondo.Dispose()
+        mioSfondo2.Dispose()
+        mioSfondo3.Dispose()
+        MiaPenna.Dispose()
 
     End Sub
 
