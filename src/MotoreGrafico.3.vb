@@ -925,7 +925,7 @@ Partial Module MotoreGrafico
                         ParY1 = valuta(ParY1, "1") : pos = pos + Errore_Parser : ParY2 = valuta(ParY2, "1") : pos = pos + Errore_Parser
                         ParX2 = valuta(ParX2, "1") : pos = pos + Errore_Parser : ParD = valuta(ParD, "1") : pos = pos + Errore_Parser
                         If pos = 0 Then
-                            If ParY1 ^ 2 + ParY2 ^ 2 = 0 Then Exit Sub
+                            If ParY1 ^ 2 + ParY2 ^ 2 = 0 Then Continue For
                             ' This is the projection of v = (col 8 pair) onto u = (col 9 pair):
                             ' u·(v·u)/|u|². It is drawn from the point in column 11. Example: v =
                             ' (3;1), u = (1;0) gives (3;0).
@@ -959,7 +959,7 @@ Partial Module MotoreGrafico
                         ParY1 = valuta(ParY1, "1") : pos = pos + Errore_Parser : ParY2 = valuta(ParY2, "1") : pos = pos + Errore_Parser
                         ParX2 = valuta(ParX2, "1") : pos = pos + Errore_Parser : ParD = valuta(ParD, "1") : pos = pos + Errore_Parser
                         If pos = 0 Then
-                            If ParY1 ^ 2 + ParY2 ^ 2 = 0 Then Exit Sub
+                            If ParY1 ^ 2 + ParY2 ^ 2 = 0 Then Continue For
                             ' This is the component of v perpendicular to u, that is v minus its
                             ' projection on u. Example: v = (3;1), u = (1;0) gives (0;1). Added to
                             ' the VETPROIEZ result with the same v and u, it gives back v.
@@ -1366,7 +1366,7 @@ Partial Module MotoreGrafico
                         ' It is normalised below, so only its direction matters.
                         ModuloDir = Sqrt(ParDX1 ^ 2 + ParDY1 ^ 2)
 
-                        If pos = 0 Then
+                        If pos = 0 AndAlso ModuloDir <> 0 Then
                             ' The arrow has length ParD along the unit direction, drawn from the
                             ' point itself.
                             TracciaVettore(ParY1, ParY2, ParDX1 / ModuloDir * ParD, ParDY1 / ModuloDir * ParD, pfscolor,
