@@ -46,8 +46,11 @@ Partial Module MotoreGrafico
                 ' image stays in place and nothing is redrawn.
                 NuovaBitMap = New Drawing.Bitmap(.PictureBox1.Width, .PictureBox1.Height)
                 NuovaGraf = Drawing.Graphics.FromImage(NuovaBitMap)
+                If Graf IsNot Nothing Then Graf.Dispose()
+                If ImBitMap IsNot Nothing Then ImBitMap.Dispose()
                 ImBitMap = NuovaBitMap
                 Graf = NuovaGraf
+                .PictureBox1.Image = ImBitMap
                 ' The plotting extents are 20 pixels smaller than the bitmap in each direction,
                 ' and every mapping divides by these extents rather than by the bitmap size.
                 base = .PictureBox1.Width - 20
@@ -57,8 +60,11 @@ Partial Module MotoreGrafico
             Else
                 NuovaBitMap = New Drawing.Bitmap(.PictureBox1.Height, .PictureBox1.Height)
                 NuovaGraf = Drawing.Graphics.FromImage(NuovaBitMap)
+                If Graf IsNot Nothing Then Graf.Dispose()
+                If ImBitMap IsNot Nothing Then ImBitMap.Dispose()
                 ImBitMap = NuovaBitMap
                 Graf = NuovaGraf
+                .PictureBox1.Image = ImBitMap
                 base = .PictureBox1.Height - 20
                 altezza = .PictureBox1.Height - 20
                 .ListBoxOggetti.Width = .PictureBox1.Width - 200
@@ -126,6 +132,10 @@ loc_exit:
         End With
         FrmGrafico.PictureBox1.Image = ImBitMap
 loc_exit:
+        miaPennaGrigia.Dispose()
+        miaPennaGrigiaChiara.Dispose()
+        miaPennaOpaca.Dispose()
+        If SolidBrush1 IsNot Nothing Then SolidBrush1.Dispose()
     End Sub
 
     '--------------------------------------------------------------------------------------------
@@ -201,6 +211,8 @@ loc_exit:
         End With
         FrmGrafico.PictureBox1.Image = ImBitMap
 loc_exit:
+        miaPennaVerde1.Dispose()
+        miaPennaVerde2.Dispose()
     End Sub
 
     '--------------------------------------------------------------------------------------------
@@ -386,6 +398,7 @@ loc_exit:
         End With
         FrmGrafico.PictureBox1.Image = ImBitMap
 loc_exit:
+        If SolidBrush1 IsNot Nothing Then SolidBrush1.Dispose()
     End Sub
 
     '--------------------------------------------------------------------------------------------
@@ -415,6 +428,9 @@ loc_exit:
         End With
         FrmGrafico.PictureBox1.Image = ImBitMap
 loc_exit:
+        miaPennaGrigia.Dispose()
+        miaPennaGrigiaChiara.Dispose()
+        miaPennaOpaca.Dispose()
     End Sub
 
     '--------------------------------------------------------------------------------------------
@@ -553,6 +569,8 @@ loc_exit:
         ' loop carries on.
         miaPenna1.EndCap = Drawing2D.LineCap.NoAnchor
         miaPenna1.StartCap = Drawing2D.LineCap.NoAnchor
+        miaPennaVerde1.Dispose()
+        miaPennaVerde2.Dispose()
         Exit Sub
 loc_exit:
         Resume Next
