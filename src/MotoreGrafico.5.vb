@@ -268,6 +268,8 @@ Partial Module MotoreGrafico
                 Next
             End If
         End With
+        myP1.Dispose()
+        myP2.Dispose()
         ' Assigned once all passes have drawn, so the window shows the finished plot.
         My.Forms.FrmGrafico.PictureBox1.Image = ImBitMap
     End Sub
