@@ -284,6 +284,9 @@ a533n:          Next
             End If
         End With
 
+        miapennag.Dispose()
+        miapenna.Dispose()
+
         'fine del disegno e visualizzazione risultati
 
         FrmGrafico.PictureBox1.Image = ImBitMap
@@ -534,6 +537,9 @@ a533n:          Next
 
         Catch
         End Try
+
+        miapennag.Dispose()
+        miapenna.Dispose()
 
         'fine del disegno e visualizzazione risultati
 
