@@ -83,6 +83,7 @@ Partial Module MotoreGrafico
         End With
 
         FrmGrafico.PictureBox1.Image = ImBitMap
+        MiaPennaSect.Dispose() : MiaPenna.Dispose()
     End Sub
 
     Public Sub TracciaVettore(ByVal a As Double, ByVal b As Double, ByVal c As Double, ByVal d As Double, ByVal colore As Color, ByVal spessore As Integer, ByVal tratteggio As Integer, ByVal rendering As Integer)
@@ -99,7 +100,7 @@ Partial Module MotoreGrafico
         Dim scalaY As Double = altezza / (y2 - y1)
         ' The scales above are computed first, but Double division by a zero range gives Infinity
         ' or NaN rather than throwing, so this later check still runs.
-        If Abs(x2 - x1) < 0.0001 OrElse Abs(y2 - y1) < 0.0001 Then Exit Sub
+        If Abs(x2 - x1) < 0.0001 OrElse Abs(y2 - y1) < 0.0001 Then GoTo errore
         ' Barb length in pixels is 1/CoefSpessore. With rendering it is 11.2 px. Otherwise it is 4
         ' + 4*spessore, so spessore 2 gives 12 px.
         If rendering Then CoefSpessore = 0.08928571428571429 Else CoefSpessore = (1 / (8 * (0.5 + spessore / 2)))
@@ -119,7 +120,7 @@ Partial Module MotoreGrafico
             ' by CoefSpessore.
             lmunu2 = CoefSpessore * Sqrt((X1_pixel) ^ 2 - 2 * (X1_pixel) * X2_pixel + (Y1_pixel) ^ 2 - 2 * Y1_pixel * Y2_pixel + (X2_pixel) ^ 2 + (Y2_pixel) ^ 2)
             ' A vector of near-zero length draws nothing and leaves the picture box untouched.
-            If Abs(lmunu2) < 0.00001 Then Exit Sub
+            If Abs(lmunu2) < 0.00001 Then GoTo errore
             Lunghpunta = lmunu2 * CoefLunghezza 'dà la lunghezza della punta in funzione del modulo
             SpessorePunta = Atan(PI / CoefLunghezza)
             ' Each base point is the start-minus-end offset turned by plus or minus
@@ -155,6 +156,7 @@ Partial Module MotoreGrafico
 
         FrmGrafico.PictureBox1.Image = ImBitMap
 errore:
+        MiaPennaSect.Dispose() : MiaPennaSect2.Dispose() : MiaPenna.Dispose()
     End Sub
 
     Public Sub TracciaFreccina(ByVal a As Double, ByVal b As Double, ByVal c As Double, ByVal d As Double, ByVal colore As Color, ByVal spessore As Integer, ByVal tratteggio As Integer)
