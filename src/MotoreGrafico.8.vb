@@ -253,9 +253,9 @@ Partial Module MotoreGrafico
 
         Next it
 
-        ' Errore_Parser holds only the result of the last evaluation, so an early exit on error
+        ' DErrore accumulates the errors of every evaluation in the step, so an early exit on error
         ' suppresses both the start and end markers.
-        If punti And Parser.Errore_Parser = 0 Then
+        If punti And DErrore = 0 Then
             ' The markers contrast with the curve: dark blue on a red curve, red otherwise. Color
             ' equality also compares the named-colour state, so only Color.Red itself triggers
             ' dark blue.
