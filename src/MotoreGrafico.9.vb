@@ -72,7 +72,7 @@ Partial Module MotoreGrafico
                 .DrawPolygon(miaPenna2, Triangol)
                 Punto1.X = xm - 2 : Punto2.X = xn - 2 : Punto3.X = xt - 2
                 Punto1.Y = ym : Punto2.Y = yn : Punto3.Y = yt
-                Triangol(1) = Punto2 : Triangol(2) = Punto3
+                Triangol(0) = Punto1 : Triangol(1) = Punto2 : Triangol(2) = Punto3
                 .DrawPolygon(miaPenna2, Triangol)
                 .FillPolygon(MioPennello, Triangol)
             Else
@@ -81,6 +81,7 @@ Partial Module MotoreGrafico
                 .FillPolygon(MioPennello, Triangol)
             End If
         End With
+        miaPenna2.Dispose() : miaPenna3.Dispose() : MioPennello.Dispose()
         FrmGrafico.PictureBox1.Image = ImBitMap
     End Sub
 
@@ -173,6 +174,7 @@ Partial Module MotoreGrafico
                 .FillPolygon(MioPennello, Quadr)
             End If
         End With
+        miaPenna2.Dispose() : miaPenna3.Dispose() : MioPennello.Dispose()
         FrmGrafico.PictureBox1.Image = ImBitMap
     End Sub
 
@@ -283,6 +285,7 @@ Partial Module MotoreGrafico
                 .FillPolygon(MioPennello, Poli)
             End If
         End With
+        miaPenna2.Dispose() : miaPenna3.Dispose() : MioPennello.Dispose()
         FrmGrafico.PictureBox1.Image = ImBitMap
     End Sub
 
