@@ -590,7 +590,7 @@ errore:
             ' means max <= min and nothing is drawn.
             base_r = (CDbl(max) - CDbl(min)) / CDbl(n)
 
-            If base_r <= 0 Then Exit Sub
+            If base_r <= 0 Then pennello.Dispose() : Exit Sub
 
             With Graf
 
@@ -699,6 +699,7 @@ errore:
         End If
 
 errore:
+        pennello.Dispose()
         Exit Sub
     End Sub
 
