@@ -1664,13 +1664,15 @@ L:
         Do While p > 0
             ' A sign right after the operator belongs to the exponent: 2^-1 reads -1 and gives
             ' 0,5.
-            If PiùMeno(Mid(s, p + 1, 1)) Then
+            If Mid(s, p + 1, 1) = "|" Then
+                i = PosNoNumDx(s, p + 2) - 1
+            ElseIf PiùMeno(Mid(s, p + 1, 1)) Then
                 i = PosNoNumDx(s, p + 1) - 1
             Else
                 i = PosNoNumDx(s, p) - 1
             End If
             bn = i - p
-            CifraDx = Mid(s, p + 1, bn)
+            CifraDx = Replace(Mid(s, p + 1, bn), "|", "")
             b = CDbl(CifraDx)
             If Mid(s, p, 1) = "^" Then
                 'di Excel
@@ -1692,6 +1694,8 @@ L:
                 Exit Function
             End If
             Risultato = (Math.Pow(a, b)).ToString("0.################")
+            ' A bracketed exponent is followed by its own @, so the result becomes the next base.
+            If Mid(s, p + 1, 1) = "|" Then Risultato = "|" & Risultato
 
             s = Left(s, j - 1) & Risultato & Mid(s, i + 1)
 
