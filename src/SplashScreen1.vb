@@ -60,10 +60,11 @@ Public Class SplashScreen1
 
         Catch ex As WebException
             ' If we got 404 (resource not found) then we'll walk down the false path.
-            Dim response As HttpWebResponse = CType(ex.Response, HttpWebResponse)
-            If response IsNot Nothing AndAlso response.StatusCode = HttpStatusCode.NotFound Then
-                Return False
-            End If
+            Using response As HttpWebResponse = CType(ex.Response, HttpWebResponse)
+                If response IsNot Nothing AndAlso response.StatusCode = HttpStatusCode.NotFound Then
+                    Return False
+                End If
+            End Using
         End Try
 
         Return False
