@@ -159,11 +159,11 @@ Public Class FrmTabellaCurvaParametrica
             Exit Sub
         End If
 
-        ' CInt rounds half to even, and rows run from 0 to numero_righe inclusive. So a=0, b=1,
-        ' passo=0,1 gives 10, which is 11 rows up to t=1. Passo 0,4 gives 2,5, which rounds to 2,
-        ' so the last t is 0,8. A quotient beyond the Integer range throws OverflowException
-        ' before the 100000 check.
-        numero_righe = CInt((CDbl(s22) - CDbl(s12)) / CDbl(s14))
+        ' The quotient is truncated, and rows run from 0 to numero_righe inclusive. So a=0, b=1,
+        ' passo=0,1 gives 10, which is 11 rows up to t=1. Passo 0,4 gives 2,5, truncated to 2,
+        ' so the last t is 0,8. A quotient above 100000 is capped before CInt, so it reaches
+        ' the 100000 check.
+        numero_righe = CInt(Math.Min(Math.Floor(CDbl(Format((CDbl(s22) - CDbl(s12)) / CDbl(s14), "0.############"))), 100001))
         If (numero_righe > 100000) Then
             MsgBox("La tabella contiene più di 100000 righe", MsgBoxStyle.Exclamation)
             TextBoxPasso.Focus()
@@ -229,6 +229,7 @@ Public Class FrmTabellaCurvaParametrica
             Dim st3 As String = DataGridView1.CurrentRow.Cells(2).Value
             Dim st4 As String
             Dim st5 As String = DataGridView1.CurrentRow.Cells(0).Value
+            If Not IsNumeric(st2) OrElse Not IsNumeric(st3) Then Exit Sub
 
             Dim x1 As Double
             Dim col As Color
