@@ -114,6 +114,8 @@ Module utilità
         Next
         ' More than one comma is rejected, e.g. "1,2,3".
         If j > 1 Then errore = False
+        ' At least one digit is required, so "," alone is rejected.
+        If Not s Like "*#*" Then errore = False
 
         If errore = False Then
             MsgBox("Sono stati immessi caratteri non consentiti. Immettere un numero decimale." & vbCrLf & vbCrLf & "Ad esempio immettere -1 oppure 0,5", vbExclamation)
