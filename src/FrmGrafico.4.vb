@@ -53,16 +53,16 @@ Partial Public Class FrmGrafico
             Select Case risposta
                 Case MsgBoxResult.Yes
                     If NomeFileFDX <> "" Then
-                        Salva(NomeFileFDX)
+                        If Not Salva(NomeFileFDX) Then e.Cancel = True : Exit Sub
                     Else
                         With SaveFileDialog1
-                            .Filter = "*.fdx|"
+                            .Filter = "*.fdx|*.fdx"
                             .RestoreDirectory = False
                             .DefaultExt = "fdx"
                             .FileName = NomeFileFDX
 
                             If .ShowDialog = System.Windows.Forms.DialogResult.OK Then
-                                Salva(.FileName)
+                                If Not Salva(.FileName) Then e.Cancel = True : Exit Sub
                                 FileFDXSalvato = True
                             Else
                                 ' Cancelling the save dialog keeps the form open, so unsaved
