@@ -229,9 +229,9 @@ Public Class FrmExcapingSet
         NonDef = False
         ' Coordinates are recomputed as start + index * step rather than accumulated, so rounding
         ' does not build up across the grid.
-        Do While xx1 + i * dx <= xx2
+        Do While xx1 + i * dx <= xx2 And i <= n_celle
             j = 0
-            Do While yy1 + j * dy <= yy2 And continua
+            Do While yy1 + j * dy <= yy2 And j <= n_celle And continua
                 ' Without this the Escape key and repaints would not be processed until the whole
                 ' grid was done.
                 Application.DoEvents()
