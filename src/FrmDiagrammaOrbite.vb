@@ -202,7 +202,7 @@ Public Class FrmDiagrammaOrbite
 
         ' Gestione errori del parser
         ' ------------------------------
-        If Parser.Errore_Parser = 1 Then
+        If Parser.Errore_Parser > 0 Then
             MsgBox("Errore di sintassi (parser) o errore nei dati", 48)
             TextBoxPasso.Focus()
             Exit Sub
