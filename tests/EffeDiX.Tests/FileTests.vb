@@ -56,6 +56,18 @@ Public Class FileTests
                    Messaggi.Clear()
                    F.FrmGrafico.NuovoToolStripMenuItem.PerformClick()
                    Assert.Empty(Messaggi)
+                   ' A save that fails (the name is now a folder) keeps the drawing, unsaved.
+                   DefinisciFunzione("x^2", traccia:=True)
+                   F.FrmGrafico.Salva(nome)
+                   DefinisciFunzione("x+1", traccia:=True)
+                   File.Delete(nome)
+                   Directory.CreateDirectory(nome)
+                   F.FrmGrafico.NuovoToolStripMenuItem.PerformClick()
+                   Directory.Delete(nome)
+                   Assert.Equal("Salvare le modifiche effettuate?", Messaggi(0))
+                   Assert.StartsWith("Impossibile salvare il file", Messaggi(1))
+                   Assert.Equal(2, Oggetti())
+                   Assert.False(F.FrmGrafico.FileFDXSalvato)
                End Sub)
     End Sub
 

@@ -217,6 +217,9 @@ Public Class IntegraliTests
                        .PulsOk.PerformClick()
                        Assert.Equal({"E' stato superato il valore massimo per n (n=2000)"}, Messaggi.ToArray())
                        Assert.Equal(1, g.ListBoxOggetti.Items.Count)
+                       .TextBox_n.Text = "0"
+                       .PulsOk.PerformClick()
+                       Assert.Equal("Il valore minimo per n è 1", Messaggi(1))
                        Messaggi.Clear()
                        .TextBox_n.Text = "5"
                        .RadioButton1.Checked = True

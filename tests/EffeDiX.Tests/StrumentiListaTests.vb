@@ -135,6 +135,14 @@ Public Class StrumentiListaTests
                    c.PulsOk.PerformClick()
                    Assert.Equal("Non è lecito utilizzare il simbolo x", Messaggi(0))
                    Assert.Equal(2, c.DataGridView1.Rows.Count)
+                   ' A power of a bracketed power, then a value past the 64-bit range: no fraction.
+                   Messaggi.Clear()
+                   For Each t In {"2^(1+1)^2", "10^20"}
+                       c.TextBoxFunzione.Text = t
+                       c.PulsOk.PerformClick()
+                   Next
+                   Assert.Empty(Messaggi)
+                   Assert.Equal({"2^(1+1)^2 =", "16", "16/1", "10^20 =", "100000000000000000000"}, Enumerable.Range(2, 5).Select(Function(i) CStr(c.DataGridView1.Item(0, i).Value)))
                    c.CheckBox1.Checked = False
                    c.Close()
                End Sub)
@@ -164,6 +172,10 @@ Public Class StrumentiListaTests
                    Assert.Equal(1, CInt(griglia.Item(1, 1).Value))
                    Assert.True(Tracciato(colore, 2, -2))
                    Assert.True(Tracciato(colore, 2, 2))
+                   ' With nothing selected "Traccia" does nothing.
+                   lista.SelectedIndex = -1
+                   F.FrmGrafico.PulsTracciaSel.PerformClick()
+                   Assert.Equal(1, CInt(griglia.Item(1, 1).Value))
                End Sub)
     End Sub
 

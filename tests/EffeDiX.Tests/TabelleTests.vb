@@ -157,6 +157,12 @@ Public Class TabelleTests
                    Assert.Equal("TESTO", F.FrmGrafico.DataGridOggetti.Item(7, 5).Value)
                    Assert.True(Tracciato(Color.DarkOrange, -1, 1))
                    Assert.Single(Messaggi)
+                   ' A step that would give more rows than the table takes is refused.
+                   With F.FrmTabella
+                       .TextBoxMin.Text = "0" : .TextBoxMax.Text = "1" : .TextBoxPasso.Text = "0,0000000001"
+                       .PulsOk.PerformClick()
+                   End With
+                   Assert.Equal("La tabella contiene più di 100000 righe", Messaggi(1))
                End Sub)
     End Sub
 
