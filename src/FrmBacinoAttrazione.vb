@@ -366,7 +366,7 @@ Public Class FrmBacinoAttrazione
 
     End Sub
 
-    Private Sub Labe13_MouseEnter(sender As Object, e As EventArgs) Handles Label13.MouseEnter
+    Private Sub Label13_MouseEnter(sender As Object, e As EventArgs) Handles Label13.MouseEnter
 
         Label13.ForeColor = Color.DodgerBlue
 
@@ -464,7 +464,7 @@ Public Class FrmBacinoAttrazione
 
     End Sub
 
-    Private Sub Labe14_MouseEnter(sender As Object, e As EventArgs) Handles Label14.MouseEnter
+    Private Sub Label14_MouseEnter(sender As Object, e As EventArgs) Handles Label14.MouseEnter
 
         Label14.ForeColor = Color.DodgerBlue
 

@@ -672,7 +672,7 @@ Public Class FrmBacinoAttrazioneEdo
     Private Sub Label13_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label13.MouseLeave
         Label13.ForeColor = Color.DarkBlue
     End Sub
-    Private Sub Labe13_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label13.MouseEnter
+    Private Sub Label13_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label13.MouseEnter
         Label13.ForeColor = Color.DodgerBlue
     End Sub
     Private Sub Label13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label13.Click
@@ -689,7 +689,7 @@ Public Class FrmBacinoAttrazioneEdo
     Private Sub Label14_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label14.MouseLeave
         Label14.ForeColor = Color.DarkBlue
     End Sub
-    Private Sub Labe14_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label14.MouseEnter
+    Private Sub Label14_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label14.MouseEnter
         Label14.ForeColor = Color.DodgerBlue
     End Sub
     Private Sub Label14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label14.Click

@@ -160,7 +160,7 @@ Public Class FrmDefPunto
         End If
     End Sub
 
-    Private Sub DialogDefPunto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmDefPunto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim f As Integer
 
         With FrmGrafico
@@ -179,7 +179,7 @@ Public Class FrmDefPunto
         End With
     End Sub
 
-    Private Sub DialogDefPunto_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmDefPunto_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
         Me.TextBoxAscissa.Focus()
     End Sub
     Private Sub PulsNuovoParametro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PulsNuovoParametro.Click

@@ -448,7 +448,7 @@ Public Class FrmDivergenza
         End Select
     End Sub
 
-    Private Sub Frmintegraledoppioparametrico_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub FrmDivergenza_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.Escape Then
             continua = False
         End If
@@ -458,7 +458,7 @@ Public Class FrmDivergenza
         Label13.ForeColor = Color.DarkBlue
     End Sub
 
-    Private Sub Labe13_MouseEnter(sender As Object, e As EventArgs) Handles Label13.MouseEnter
+    Private Sub Label13_MouseEnter(sender As Object, e As EventArgs) Handles Label13.MouseEnter
         Label13.ForeColor = Color.DodgerBlue
     End Sub
 
@@ -599,7 +599,7 @@ Public Class FrmDivergenza
         Label14.ForeColor = Color.DarkBlue
     End Sub
 
-    Private Sub Labe14_MouseEnter(sender As Object, e As EventArgs) Handles Label14.MouseEnter
+    Private Sub Label14_MouseEnter(sender As Object, e As EventArgs) Handles Label14.MouseEnter
         Label14.ForeColor = Color.DodgerBlue
     End Sub
 
@@ -632,7 +632,7 @@ Public Class FrmDivergenza
         Label7.ForeColor = Color.DarkBlue
     End Sub
 
-    Private Sub Labe7_MouseEnter(sender As Object, e As EventArgs) Handles Label7.MouseEnter
+    Private Sub Label7_MouseEnter(sender As Object, e As EventArgs) Handles Label7.MouseEnter
         Label7.ForeColor = Color.DodgerBlue
     End Sub
 

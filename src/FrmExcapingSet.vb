@@ -355,7 +355,7 @@ Public Class FrmExcapingSet
         Label13.ForeColor = Color.DarkBlue
     End Sub
 
-    Private Sub Labe13_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label13.MouseEnter
+    Private Sub Label13_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label13.MouseEnter
         Label13.ForeColor = Color.DodgerBlue
     End Sub
 
@@ -476,14 +476,14 @@ Public Class FrmExcapingSet
         Label14.ForeColor = Color.DarkBlue
     End Sub
 
-    Private Sub Labe14_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label14.MouseEnter
+    Private Sub Label14_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label14.MouseEnter
         Label14.ForeColor = Color.DodgerBlue
     End Sub
 
     ''' <summary>
     ''' Fires while a text box has focus only because KeyPreview is True in the designer.
     ''' </summary>
-    Private Sub FrmEscapingSet_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub FrmExcapingSet_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then
             continua = False
         End If

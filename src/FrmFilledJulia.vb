@@ -326,7 +326,7 @@ Public Class FrmFilledJulia
         Label13.ForeColor = Color.DarkBlue
     End Sub
 
-    Private Sub Labe13_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label13.MouseEnter
+    Private Sub Label13_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label13.MouseEnter
         Label13.ForeColor = Color.DodgerBlue
     End Sub
 
@@ -446,7 +446,7 @@ Public Class FrmFilledJulia
         Label14.ForeColor = Color.DarkBlue
     End Sub
 
-    Private Sub Labe14_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label14.MouseEnter
+    Private Sub Label14_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label14.MouseEnter
         Label14.ForeColor = Color.DodgerBlue
     End Sub
 
@@ -454,7 +454,7 @@ Public Class FrmFilledJulia
     ''' This handler sees ESC while a child control has focus because KeyPreview is True. During a
     ''' run it is reached only through DoEvents.
     ''' </summary>
-    Private Sub FrmEscapingSet_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub FrmFilledJulia_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then
             continua = False
         End If

@@ -488,7 +488,7 @@ Partial Public Class FrmGrafico
         SliderTopMostTrue()
     End Sub
 
-    Private Sub MiniatureToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MiniatureToolStripMenuItem.Click
+    Private Sub MiniatureToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MiniatureToolStripMenuItem.Click
         FrmMiniature.Show()
         FrmMiniature.MostraMiniature(1)
         FrmMiniature.Focus()

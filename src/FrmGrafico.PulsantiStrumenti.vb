@@ -420,7 +420,7 @@ Partial Public Class FrmGrafico
         FrmLuogoPunti.TextBox_f.Focus()
     End Sub
 
-    Private Sub ExcapingSetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EscapingSetToolStripMenuItem.Click
+    Private Sub EscapingSetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EscapingSetToolStripMenuItem.Click
         ' This is the same target as ToolStripMenuItemSdd8.
         FrmExcapingSet.Show()
         FrmExcapingSet.TextBox_f.Focus()

@@ -88,7 +88,7 @@ Partial Public Class FrmGrafico
     ''' stored values with ImpostaValoriDefault(ind) and focuses the dialog's first input. If
     ''' nothing is selected, or the tag matches no branch, no dialog opens.
     ''' </summary>
-    Private Sub ApriFinestraOggettoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ApriFinestraOggettoContextMenuItem.Click
+    Private Sub ApriFinestraOggettoContextMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ApriFinestraOggettoContextMenuItem.Click
 
         Dim ind As Integer = ListBoxOggetti.SelectedIndex
 

@@ -216,7 +216,7 @@ Partial Public Class FrmGrafico
     End Sub
 
 
-    Private Sub OrbitaDiscreta1DToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OrbitaDiscreta1DToolStripMenuItem.Click
+    Private Sub OrbitaDiscreta1DToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OrbitaDiscreta1DToolStripMenuItem.Click
         Dim indice As Integer
         Dim f As String
 

@@ -582,7 +582,7 @@ Public Class FrmLuogoPunti
         Label13.ForeColor = Color.DarkBlue
 
     End Sub
-    Private Sub Labe13_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) _
+    Private Sub Label13_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles Label13.MouseEnter
 
         Label13.ForeColor = Color.DodgerBlue
@@ -726,7 +726,7 @@ Public Class FrmLuogoPunti
         Label14.ForeColor = Color.DarkBlue
 
     End Sub
-    Private Sub Labe14_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) _
+    Private Sub Label14_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles Label14.MouseEnter
 
         Label14.ForeColor = Color.DodgerBlue

@@ -285,7 +285,7 @@ Public Class FrmOrbitaDiscreta2D
     ''' <summary>
     ''' Small points apply only to the orbit plot, so the box is disabled for the X and Y plots.
     ''' </summary>
-    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonOrbita.CheckedChanged
+    Private Sub RadioButtonOrbita_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonOrbita.CheckedChanged
 
         If RadioButtonOrbita.Checked Then
 

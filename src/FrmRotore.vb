@@ -476,7 +476,7 @@ Public Class FrmRotore
     ''' <summary>
     ''' This works only because KeyPreview is True on the form.
     ''' </summary>
-    Private Sub Frmintegraledoppioparametrico_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub FrmRotore_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.Escape Then
             continua = False
         End If
@@ -487,7 +487,7 @@ Public Class FrmRotore
         Label13.ForeColor = Color.DarkBlue
     End Sub
 
-    Private Sub Labe13_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label13.MouseEnter
+    Private Sub Label13_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label13.MouseEnter
         Label13.ForeColor = Color.DodgerBlue
     End Sub
 
@@ -627,7 +627,7 @@ Public Class FrmRotore
         Label14.ForeColor = Color.DarkBlue
     End Sub
 
-    Private Sub Labe14_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label14.MouseEnter
+    Private Sub Label14_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label14.MouseEnter
         Label14.ForeColor = Color.DodgerBlue
     End Sub
 
@@ -656,7 +656,7 @@ Public Class FrmRotore
         Label7.ForeColor = Color.DarkBlue
     End Sub
 
-    Private Sub Labe7_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label7.MouseEnter
+    Private Sub Label7_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label7.MouseEnter
         Label7.ForeColor = Color.DodgerBlue
     End Sub
 

@@ -433,7 +433,7 @@ Public Class FrmSistemaAlgebrico
         Label13.ForeColor = Color.DarkBlue
     End Sub
 
-    Private Sub Labe13_MouseEnter(sender As Object, e As EventArgs) Handles Label13.MouseEnter
+    Private Sub Label13_MouseEnter(sender As Object, e As EventArgs) Handles Label13.MouseEnter
         Label13.ForeColor = Color.DodgerBlue
     End Sub
 
@@ -448,7 +448,7 @@ Public Class FrmSistemaAlgebrico
         Label14.ForeColor = Color.DarkBlue
     End Sub
 
-    Private Sub Labe14_MouseEnter(sender As Object, e As EventArgs) Handles Label14.MouseEnter
+    Private Sub Label14_MouseEnter(sender As Object, e As EventArgs) Handles Label14.MouseEnter
         Label14.ForeColor = Color.DodgerBlue
     End Sub
 

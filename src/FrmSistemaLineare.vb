@@ -178,7 +178,7 @@ Public Class FrmSistemaLineare
         ImpostaDGV2(n)
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmSistemaLineare_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         n = 3
         ' Built for 3 unknowns to match the combo box's initial text.
         ImpostaDGV1(3)

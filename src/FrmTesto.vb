@@ -146,7 +146,7 @@ Public Class FrmTesto
 
     End Sub
 
-    Private Sub FrmEspressione_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub FrmTesto_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         'Se si preme F8 inserisce le coordinate del punto nelle caselle
         Dim punto As String
         Dim pos As Integer
