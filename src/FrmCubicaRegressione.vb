@@ -169,20 +169,20 @@ Public Class FrmCubicaRegressione
                     Dim obj As System.IO.FileStream
                     obj = New System.IO.FileStream(.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
                     Try
-                    Dim rd As System.IO.StreamReader
-                    rd = New System.IO.StreamReader(obj)
-                    DataGridView1.Rows.Clear()
-                    c = Chr(9)
+                        Dim rd As System.IO.StreamReader
+                        rd = New System.IO.StreamReader(obj)
+                        DataGridView1.Rows.Clear()
+                        c = Chr(9)
 
-                    ' Each line is split at its first tab. A line without a tab makes Mid throw,
-                    ' and the handler below then empties the grid.
-                    While rd.Peek >= 0
-                        vari_stati_di_visual = rd.ReadLine()
-                        pos = InStr(vari_stati_di_visual, c)
-                        val_x = Mid(vari_stati_di_visual, 1, pos - 1)
-                        val_y = Mid(vari_stati_di_visual, pos + 1)
-                        DataGridView1.Rows.Add(val_x, val_y)
-                    End While
+                        ' Each line is split at its first tab. A line without a tab makes Mid throw,
+                        ' and the handler below then empties the grid.
+                        While rd.Peek >= 0
+                            vari_stati_di_visual = rd.ReadLine()
+                            pos = InStr(vari_stati_di_visual, c)
+                            val_x = Mid(vari_stati_di_visual, 1, pos - 1)
+                            val_y = Mid(vari_stati_di_visual, pos + 1)
+                            DataGridView1.Rows.Add(val_x, val_y)
+                        End While
 
                     Finally
                         obj.Close()

@@ -122,31 +122,31 @@ Public Class FrmGraficoDispersione
 
                     Using myStream As New System.IO.FileStream(.FileName, IO.FileMode.Open, IO.FileAccess.Read)
 
-                    Dim sr As New System.IO.StreamReader(myStream)
+                        Dim sr As New System.IO.StreamReader(myStream)
 
-                    Dim testo As String
-                    Dim x, y As String
-                    Dim pos As Integer
-                    Dim tabt As Char
+                        Dim testo As String
+                        Dim x, y As String
+                        Dim pos As Integer
+                        Dim tabt As Char
 
-                    If tipo = "NoUnione" Then
-                        DataGridView1.Rows.Clear()
-                    End If
+                        If tipo = "NoUnione" Then
+                            DataGridView1.Rows.Clear()
+                        End If
 
-                    tabt = Chr(9)    'identifica carattere tabulazione
+                        tabt = Chr(9)    'identifica carattere tabulazione
 
-                    Do While sr.Peek >= 0
+                        Do While sr.Peek >= 0
 
-                        testo = sr.ReadLine()
-                        ' A line without a tab gives pos = 0, and Mid with length -1 throws.
-                        ' Control then reaches the Catch, which clears the table unless
-                        ' merging.
-                        pos = InStr(testo, tabt)
-                        x = Mid(testo, 1, pos - 1)
-                        y = Mid(testo, pos + 1)
-                        DataGridView1.Rows.Add(x, y)
+                            testo = sr.ReadLine()
+                            ' A line without a tab gives pos = 0, and Mid with length -1 throws.
+                            ' Control then reaches the Catch, which clears the table unless
+                            ' merging.
+                            pos = InStr(testo, tabt)
+                            x = Mid(testo, 1, pos - 1)
+                            y = Mid(testo, pos + 1)
+                            DataGridView1.Rows.Add(x, y)
 
-                    Loop
+                        Loop
 
                     End Using
 

@@ -265,27 +265,27 @@ Public Class FrmInterpola
                 If .ShowDialog = Windows.Forms.DialogResult.OK Then
 
                     Using fs As New System.IO.FileStream(.FileName, IO.FileMode.Open, IO.FileAccess.Read)
-                    Using r As New System.IO.StreamReader(fs)
-                    ' Read data in
-                    Dim readLine As String
-                    ' Import replaces the grid contents. On any failure the Catch clears the grid
-                    ' again, so no partial import remains.
-                    Me.DataGridView1.Rows.Clear()
-                    delim = "" & Chr(9)
+                        Using r As New System.IO.StreamReader(fs)
+                            ' Read data in
+                            Dim readLine As String
+                            ' Import replaces the grid contents. On any failure the Catch clears the grid
+                            ' again, so no partial import remains.
+                            Me.DataGridView1.Rows.Clear()
+                            delim = "" & Chr(9)
 
-                    Do While r.Peek() >= 0
-                        readLine = r.ReadLine()
-                        ' A line without a TAB gives n = 0. Mid then receives length -1 and
-                        ' throws, which ends up in the Catch. Anything after the first TAB goes to
-                        ' the ordinate.
-                        n = InStr(readLine, delim)
-                        ascissa = Mid(readLine, 1, n - 1)
-                        ordinata = Mid(readLine, n + 1)
-                        Me.DataGridView1.Rows.Add(ascissa, ordinata)
-                    Loop
+                            Do While r.Peek() >= 0
+                                readLine = r.ReadLine()
+                                ' A line without a TAB gives n = 0. Mid then receives length -1 and
+                                ' throws, which ends up in the Catch. Anything after the first TAB goes to
+                                ' the ordinate.
+                                n = InStr(readLine, delim)
+                                ascissa = Mid(readLine, 1, n - 1)
+                                ordinata = Mid(readLine, n + 1)
+                                Me.DataGridView1.Rows.Add(ascissa, ordinata)
+                            Loop
 
-                    fs.Close()
-                    End Using
+                            fs.Close()
+                        End Using
                     End Using
                 End If
             End With

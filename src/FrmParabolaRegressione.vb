@@ -178,22 +178,22 @@ Public Class FrmParabolaRegressione
                     file1 = New FileStream(.FileName, FileMode.Open, FileAccess.Read)
                     Dim read1 As New StreamReader(file1)
                     Try
-                    Dim car As String
-                    ' The grid is cleared before reading, so a failed import leaves it empty
-                    ' rather than mixed.
-                    Me.DataGridView1.Rows.Clear()
-                    c = vbTab
-                    While read1.Peek() >= 0
-                        car = read1.ReadLine()
-                        'cerco la prima tabulazione
-                        pos_tabul = InStr(car, c)
-                        ' A line with no tab makes InStr return 0, so Mid gets length -1 and
-                        ' throws. The handler then clears the grid.
-                        nome = Mid(car, 1, pos_tabul - 1)
-                        valore = Mid(car, pos_tabul + 1)
-                        'inserisco nella tabella e incremento la riga di inserimento
-                        DataGridView1.Rows.Add(nome, valore)
-                    End While
+                        Dim car As String
+                        ' The grid is cleared before reading, so a failed import leaves it empty
+                        ' rather than mixed.
+                        Me.DataGridView1.Rows.Clear()
+                        c = vbTab
+                        While read1.Peek() >= 0
+                            car = read1.ReadLine()
+                            'cerco la prima tabulazione
+                            pos_tabul = InStr(car, c)
+                            ' A line with no tab makes InStr return 0, so Mid gets length -1 and
+                            ' throws. The handler then clears the grid.
+                            nome = Mid(car, 1, pos_tabul - 1)
+                            valore = Mid(car, pos_tabul + 1)
+                            'inserisco nella tabella e incremento la riga di inserimento
+                            DataGridView1.Rows.Add(nome, valore)
+                        End While
                     Finally
                         read1.Close()
                         file1.Close()

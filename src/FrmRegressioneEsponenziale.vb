@@ -178,23 +178,23 @@ Public Class FrmRegressioneEsponenziale
                 .DefaultExt = "txt"
                 If (.ShowDialog() = DialogResult.OK) Then
                     Using fstream As New System.IO.FileStream(.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                    Dim leggivalore As New System.IO.StreamReader(fstream)
-                    Dim testo As String
-                    Dim stringa1, stringa2 As String
-                    Dim contatore As Integer
-                    DataGridView1.Rows.Clear()
-                    Dim carattere As Char = Chr(9)
-                    Do While leggivalore.Peek >= 0
-                        testo = leggivalore.ReadLine()
-                        ' Each line is split at its first tab. A line with no tab gives a negative
-                        ' length to Mid, which throws, so the grid is cleared and the message
-                        ' shown.
-                        contatore = InStr(testo, carattere)
-                        stringa1 = Mid(testo, 1, contatore - 1)
-                        stringa2 = Mid(testo, contatore + 1)
-                        DataGridView1.Rows.Add(stringa1, stringa2)
-                    Loop
-                    fstream.Close()
+                        Dim leggivalore As New System.IO.StreamReader(fstream)
+                        Dim testo As String
+                        Dim stringa1, stringa2 As String
+                        Dim contatore As Integer
+                        DataGridView1.Rows.Clear()
+                        Dim carattere As Char = Chr(9)
+                        Do While leggivalore.Peek >= 0
+                            testo = leggivalore.ReadLine()
+                            ' Each line is split at its first tab. A line with no tab gives a negative
+                            ' length to Mid, which throws, so the grid is cleared and the message
+                            ' shown.
+                            contatore = InStr(testo, carattere)
+                            stringa1 = Mid(testo, 1, contatore - 1)
+                            stringa2 = Mid(testo, contatore + 1)
+                            DataGridView1.Rows.Add(stringa1, stringa2)
+                        Loop
+                        fstream.Close()
                     End Using
                 End If
             End With
@@ -245,16 +245,16 @@ Public Class FrmRegressioneEsponenziale
             SaveFileDialog1.DefaultExt = "txt"
             If (SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK) Then
                 Try
-                Using fstream As New System.IO.FileStream(SaveFileDialog1.FileName, IO.FileMode.Create, IO.FileAccess.Write)
-                Dim scrivivalore As New System.IO.StreamWriter(fstream)
-                ' Stops at RowCount-2 to skip the new-entry row; x and y are joined by a tab, the
-                ' format that PulsImporta_Click reads back.
-                For i = 0 To righe - 2
-                    scrivivalore.WriteLine(.Item(0, i).Value + vbTab + .Item(1, i).Value)
-                Next
-                scrivivalore.Flush()
-                fstream.Close()
-                End Using
+                    Using fstream As New System.IO.FileStream(SaveFileDialog1.FileName, IO.FileMode.Create, IO.FileAccess.Write)
+                        Dim scrivivalore As New System.IO.StreamWriter(fstream)
+                        ' Stops at RowCount-2 to skip the new-entry row; x and y are joined by a tab, the
+                        ' format that PulsImporta_Click reads back.
+                        For i = 0 To righe - 2
+                            scrivivalore.WriteLine(.Item(0, i).Value + vbTab + .Item(1, i).Value)
+                        Next
+                        scrivivalore.Flush()
+                        fstream.Close()
+                    End Using
                 Catch exc As Exception
                     MsgBox("Impossibile salvare il file" & vbCrLf & "(il file potrebbe essere utilizzato da un altro programma)", MsgBoxStyle.Exclamation)
                 End Try

@@ -224,20 +224,20 @@ Public Class FrmRegressioneFunzionePotenza
                     Dim Lett As New System.IO.StreamReader(fin)
                     Try
 
-                    DataGridView1.Rows.Clear()
-                    Dim x, y As String
-                    Dim p As Integer
-                    Dim c As Char
-                    c = vbTab
-                    While Lett.Peek >= 0
-                        Dim s As String = Lett.ReadLine()
-                        ' A line without a tab, including a blank one, makes p zero and Mid throw.
-                        ' The Catch then clears the grid.
-                        p = InStr(s, c)
-                        x = Mid(s, 1, p - 1)
-                        y = Mid(s, p + 1)
-                        DataGridView1.Rows.Add(x, y)
-                    End While
+                        DataGridView1.Rows.Clear()
+                        Dim x, y As String
+                        Dim p As Integer
+                        Dim c As Char
+                        c = vbTab
+                        While Lett.Peek >= 0
+                            Dim s As String = Lett.ReadLine()
+                            ' A line without a tab, including a blank one, makes p zero and Mid throw.
+                            ' The Catch then clears the grid.
+                            p = InStr(s, c)
+                            x = Mid(s, 1, p - 1)
+                            y = Mid(s, p + 1)
+                            DataGridView1.Rows.Add(x, y)
+                        End While
                     Finally
                         fin.Close()
                     End Try

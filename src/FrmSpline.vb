@@ -119,24 +119,24 @@ Public Class FrmSpline
                     Dim sr As IO.StreamReader
                     fs = New IO.FileStream(.FileName, IO.FileMode.Open, IO.FileAccess.Read)
                     Try
-                    sr = New IO.StreamReader(fs)
-                    ' The grid is cleared before reading, and cleared again on any error, so a
-                    ' failed import leaves it empty.
-                    Me.DataGridView1.Rows.Clear()
-                    d = Chr(Keys.Tab)
-                    Dim s As String
-                    Dim k As Integer
-                    Do While sr.Peek >= 0
-                        s = sr.ReadLine
-                        k = InStr(s, CStr(d))
-                        ' If a line has no tab, k is 0 and Mid gets a length of -1 and throws,
-                        ' which sends the whole import to the Catch.
-                        s1 = Mid(s, 1, k - 1)
-                        s2 = Mid(s, k + 1)
-                        DataGridView1.Rows.Add(s1, s2)
-                    Loop
+                        sr = New IO.StreamReader(fs)
+                        ' The grid is cleared before reading, and cleared again on any error, so a
+                        ' failed import leaves it empty.
+                        Me.DataGridView1.Rows.Clear()
+                        d = Chr(Keys.Tab)
+                        Dim s As String
+                        Dim k As Integer
+                        Do While sr.Peek >= 0
+                            s = sr.ReadLine
+                            k = InStr(s, CStr(d))
+                            ' If a line has no tab, k is 0 and Mid gets a length of -1 and throws,
+                            ' which sends the whole import to the Catch.
+                            s1 = Mid(s, 1, k - 1)
+                            s2 = Mid(s, k + 1)
+                            DataGridView1.Rows.Add(s1, s2)
+                        Loop
                     Finally
-                    fs.Close()
+                        fs.Close()
                     End Try
                 End If
             End With

@@ -234,20 +234,20 @@ salta:
 
                 If .ShowDialog() = DialogResult.OK Then
                     Using fs As New FileStream(.FileName, FileMode.Open, FileAccess.Read)
-                    Dim sr As New StreamReader(fs)
-                    c = vbTab
+                        Dim sr As New StreamReader(fs)
+                        c = vbTab
 
-                    Do While sr.Peek >= 0
-                        Dim zz As String = sr.ReadLine ' legge la riga
-                        ' For the line "1.5<TAB>2", posizione is 4, x is "1.5" and y is "2". A
-                        ' line without a tab gives posizione 0, Mid raises, and control lands in
-                        ' the Catch.
-                        posizione = InStr(zz, c)
-                        x = Mid(zz, 1, posizione - 1)
-                        y = Mid(zz, posizione + 1)
-                        DataGridView1.Rows.Add(x, y)
-                    Loop
-                    fs.Close()
+                        Do While sr.Peek >= 0
+                            Dim zz As String = sr.ReadLine ' legge la riga
+                            ' For the line "1.5<TAB>2", posizione is 4, x is "1.5" and y is "2". A
+                            ' line without a tab gives posizione 0, Mid raises, and control lands in
+                            ' the Catch.
+                            posizione = InStr(zz, c)
+                            x = Mid(zz, 1, posizione - 1)
+                            y = Mid(zz, posizione + 1)
+                            DataGridView1.Rows.Add(x, y)
+                        Loop
+                        fs.Close()
                     End Using
 
                 End If
