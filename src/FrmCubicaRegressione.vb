@@ -237,17 +237,21 @@ Public Class FrmCubicaRegressione
             SaveFileDialog1.RestoreDirectory = False
             SaveFileDialog1.DefaultExt = "txt"
             If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-                Dim obj As System.IO.FileStream
-                obj = New System.IO.FileStream(SaveFileDialog1.FileName, System.IO.FileMode.Create, System.IO.FileAccess.Write)
-                Dim wr As System.IO.StreamWriter
-                wr = New System.IO.StreamWriter(obj)
-                ' The last row is the empty new-entry row and is not written.
-                For i = 0 To dataRow - 2
-                    wr.WriteLine(.Item(0, i).Value + vbTab + .Item(1, i).Value)
-                Next
+                Try
+                    Dim obj As System.IO.FileStream
+                    obj = New System.IO.FileStream(SaveFileDialog1.FileName, System.IO.FileMode.Create, System.IO.FileAccess.Write)
+                    Dim wr As System.IO.StreamWriter
+                    wr = New System.IO.StreamWriter(obj)
+                    ' The last row is the empty new-entry row and is not written.
+                    For i = 0 To dataRow - 2
+                        wr.WriteLine(.Item(0, i).Value + vbTab + .Item(1, i).Value)
+                    Next
 
-                wr.Flush()
-                obj.Close()
+                    wr.Flush()
+                    obj.Close()
+                Catch ex As Exception
+                    MsgBox("Impossibile salvare il file" & vbCrLf & "(il file potrebbe essere utilizzato da un altro programma)", MsgBoxStyle.Exclamation)
+                End Try
             End If
         End With
     End Sub

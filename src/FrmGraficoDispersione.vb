@@ -207,22 +207,26 @@ Public Class FrmGraficoDispersione
             SaveFileDialog1.DefaultExt = "txt"
 
             If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-                Dim myStream As New System.IO.FileStream(SaveFileDialog1.FileName, System.IO.FileMode.Create, System.IO.FileAccess.Write)
-                Dim sw As New System.IO.StreamWriter(myStream)
+                Try
+                    Dim myStream As New System.IO.FileStream(SaveFileDialog1.FileName, System.IO.FileMode.Create, System.IO.FileAccess.Write)
+                    Dim sw As New System.IO.StreamWriter(myStream)
 
-                For i As Integer = 0 To num_righe - 1
-                    ' In VB, Nothing = "" is True, so empty cells are also written as "0", and the
-                    ' grid is changed as well.
-                    If .Item(0, i).Value = "" Then
-                        .Item(0, i).Value = "0"
-                    End If
-                    If .Item(1, i).Value = "" Then
-                        .Item(1, i).Value = "0"
-                    End If
-                    sw.WriteLine(.Item(0, i).Value + Chr(9) + .Item(1, i).Value)
-                Next
-                sw.Flush()
-                myStream.Close()
+                    For i As Integer = 0 To num_righe - 1
+                        ' In VB, Nothing = "" is True, so empty cells are also written as "0", and the
+                        ' grid is changed as well.
+                        If .Item(0, i).Value = "" Then
+                            .Item(0, i).Value = "0"
+                        End If
+                        If .Item(1, i).Value = "" Then
+                            .Item(1, i).Value = "0"
+                        End If
+                        sw.WriteLine(.Item(0, i).Value + Chr(9) + .Item(1, i).Value)
+                    Next
+                    sw.Flush()
+                    myStream.Close()
+                Catch ex As Exception
+                    MsgBox("Impossibile salvare il file" & vbCrLf & "(il file potrebbe essere utilizzato da un altro programma)", MsgBoxStyle.Exclamation)
+                End Try
             End If
         End With
     End Sub
@@ -300,21 +304,25 @@ Public Class FrmGraficoDispersione
             SaveFileDialog1.DefaultExt = "txt"
 
             If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
+                Try
 
-                Dim myStream As New System.IO.FileStream(SaveFileDialog1.FileName, System.IO.FileMode.Create, System.IO.FileAccess.Write)
+                    Dim myStream As New System.IO.FileStream(SaveFileDialog1.FileName, System.IO.FileMode.Create, System.IO.FileAccess.Write)
 
 
-                Dim sw As New System.IO.StreamWriter(myStream)
+                    Dim sw As New System.IO.StreamWriter(myStream)
 
-                For i = 0 To num_righe - 1
-                    If .Item(2, i).Value = True Then
+                    For i = 0 To num_righe - 1
+                        If .Item(2, i).Value = True Then
 
-                        sw.WriteLine(Convert.ToString(.Item(0, i).Value) & Chr(9) & Convert.ToString(.Item(1, i).Value))
+                            sw.WriteLine(Convert.ToString(.Item(0, i).Value) & Chr(9) & Convert.ToString(.Item(1, i).Value))
 
-                    End If
-                Next
-                sw.Flush()
-                myStream.Close()
+                        End If
+                    Next
+                    sw.Flush()
+                    myStream.Close()
+                Catch ex As Exception
+                    MsgBox("Impossibile salvare il file" & vbCrLf & "(il file potrebbe essere utilizzato da un altro programma)", MsgBoxStyle.Exclamation)
+                End Try
             End If
         End With
 

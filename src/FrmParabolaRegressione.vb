@@ -250,18 +250,22 @@ Public Class FrmParabolaRegressione
             SaveFileDialog1.DefaultExt = "txt"
 
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Dim file2 As System.IO.FileStream
-                file2 = New System.IO.FileStream(SaveFileDialog1.FileName, System.IO.FileMode.Create, System.IO.FileAccess.Write)
-                Dim write2 As New System.IO.StreamWriter(file2)
+                Try
+                    Dim file2 As System.IO.FileStream
+                    file2 = New System.IO.FileStream(SaveFileDialog1.FileName, System.IO.FileMode.Create, System.IO.FileAccess.Write)
+                    Dim write2 As New System.IO.StreamWriter(file2)
 
-                ' Stops at righe - 2 to skip the blank entry row. Writes x TAB y, the layout
-                ' PulsImporta reads.
-                For i = 0 To righe - 2
-                    write2.WriteLine(.Item(0, i).Value + vbTab + .Item(1, i).Value)
-                Next i
+                    ' Stops at righe - 2 to skip the blank entry row. Writes x TAB y, the layout
+                    ' PulsImporta reads.
+                    For i = 0 To righe - 2
+                        write2.WriteLine(.Item(0, i).Value + vbTab + .Item(1, i).Value)
+                    Next i
 
-                write2.Flush()
-                file2.Close()
+                    write2.Flush()
+                    file2.Close()
+                Catch ex As Exception
+                    MsgBox("Impossibile salvare il file" & vbCrLf & "(il file potrebbe essere utilizzato da un altro programma)", MsgBoxStyle.Exclamation)
+                End Try
             End If
         End With
     End Sub

@@ -295,17 +295,21 @@ Public Class FrmRegressioneFunzionePotenza
 
 
             If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
+                Try
 
-                Dim fout As New System.IO.FileStream(SaveFileDialog1.FileName, System.IO.FileMode.Create, System.IO.FileAccess.Write)
-                Dim vscrivi As New System.IO.StreamWriter(fout)
+                    Dim fout As New System.IO.FileStream(SaveFileDialog1.FileName, System.IO.FileMode.Create, System.IO.FileAccess.Write)
+                    Dim vscrivi As New System.IO.StreamWriter(fout)
 
-                ' Skips the new-entry row. Each line is written as x, tab, y, the format the
-                ' import reads.
-                For i = 0 To righe - 2
-                    vscrivi.WriteLine(.Item(0, i).Value + vbTab + .Item(1, i).Value)
-                Next i
-                vscrivi.Flush()
-                fout.Close()
+                    ' Skips the new-entry row. Each line is written as x, tab, y, the format the
+                    ' import reads.
+                    For i = 0 To righe - 2
+                        vscrivi.WriteLine(.Item(0, i).Value + vbTab + .Item(1, i).Value)
+                    Next i
+                    vscrivi.Flush()
+                    fout.Close()
+                Catch ex As Exception
+                    MsgBox("Impossibile salvare il file" & vbCrLf & "(il file potrebbe essere utilizzato da un altro programma)", MsgBoxStyle.Exclamation)
+                End Try
             End If
 
         End With

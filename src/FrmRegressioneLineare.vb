@@ -246,17 +246,21 @@ Public Class FrmRegressioneLineare
             SaveFileDialog1.RestoreDirectory = False
             SaveFileDialog1.DefaultExt = "txt"
             If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-                filestr = New IO.FileStream(SaveFileDialog1.FileName, _
-                         IO.FileMode.Create, IO.FileAccess.Write)
-                filewriter = New IO.StreamWriter(filestr)
-                Dim i As Integer
-                ' r - 2 skips the new-entry row; the tab-delimited output is the format the import
-                ' reads.
-                For i = 0 To r - 2
-                    filewriter.WriteLine(.Item(0, i).Value + vbTab + .Item(1, i).Value)
-                Next i
-                filewriter.Flush()
-                filestr.Close()
+                Try
+                    filestr = New IO.FileStream(SaveFileDialog1.FileName, _
+                             IO.FileMode.Create, IO.FileAccess.Write)
+                    filewriter = New IO.StreamWriter(filestr)
+                    Dim i As Integer
+                    ' r - 2 skips the new-entry row; the tab-delimited output is the format the import
+                    ' reads.
+                    For i = 0 To r - 2
+                        filewriter.WriteLine(.Item(0, i).Value + vbTab + .Item(1, i).Value)
+                    Next i
+                    filewriter.Flush()
+                    filestr.Close()
+                Catch ex As Exception
+                    MsgBox("Impossibile salvare il file" & vbCrLf & "(il file potrebbe essere utilizzato da un altro programma)", MsgBoxStyle.Exclamation)
+                End Try
             End If
         End With
     End Sub

@@ -260,20 +260,24 @@ Public Class FrmRegressioneLogaritmica
             SaveFileDialog1.RestoreDirectory = False
             SaveFileDialog1.DefaultExt = "txt"
             If (SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK) Then
+                Try
 
-                'Crea un file e prepara la scrittura...
-                Dim fs As New IO.FileStream(SaveFileDialog1.FileName,
-                IO.FileMode.Create, IO.FileAccess.Write)
-                Dim sw As New IO.StreamWriter(fs)
+                    'Crea un file e prepara la scrittura...
+                    Dim fs As New IO.FileStream(SaveFileDialog1.FileName,
+                    IO.FileMode.Create, IO.FileAccess.Write)
+                    Dim sw As New IO.StreamWriter(fs)
 
-                'Scrive sul file
-                For riga = 0 To nriga - 2
-                    sw.WriteLine(.Item(0, riga).Value + vbTab + .Item(1, riga).Value)
-                Next riga
+                    'Scrive sul file
+                    For riga = 0 To nriga - 2
+                        sw.WriteLine(.Item(0, riga).Value + vbTab + .Item(1, riga).Value)
+                    Next riga
 
-                'Alla fine chiudi il file...
-                sw.Flush()
-                fs.Close()
+                    'Alla fine chiudi il file...
+                    sw.Flush()
+                    fs.Close()
+                Catch ex As Exception
+                    MsgBox("Impossibile salvare il file" & vbCrLf & "(il file potrebbe essere utilizzato da un altro programma)", MsgBoxStyle.Exclamation)
+                End Try
             End If
         End With
     End Sub

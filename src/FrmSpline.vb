@@ -180,17 +180,21 @@ Public Class FrmSpline
             SaveFileDialog1.RestoreDirectory = False
             SaveFileDialog1.DefaultExt = "txt"
             If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-                Dim fs As IO.FileStream
-                Dim sw As IO.StreamWriter
-                fs = New IO.FileStream(SaveFileDialog1.FileName, IO.FileMode.Create, IO.FileAccess.Write)
-                sw = New IO.StreamWriter(fs)
-                ' Stops before the empty new-entry row. Tab-separated lines match what
-                ' PulsImporta_Click reads.
-                For r = 0 To n - 2
-                    sw.WriteLine(.Item(0, r).Value + vbTab + .Item(1, r).Value)
-                Next
-                sw.Flush()
-                fs.Close()
+                Try
+                    Dim fs As IO.FileStream
+                    Dim sw As IO.StreamWriter
+                    fs = New IO.FileStream(SaveFileDialog1.FileName, IO.FileMode.Create, IO.FileAccess.Write)
+                    sw = New IO.StreamWriter(fs)
+                    ' Stops before the empty new-entry row. Tab-separated lines match what
+                    ' PulsImporta_Click reads.
+                    For r = 0 To n - 2
+                        sw.WriteLine(.Item(0, r).Value + vbTab + .Item(1, r).Value)
+                    Next
+                    sw.Flush()
+                    fs.Close()
+                Catch ex As Exception
+                    MsgBox("Impossibile salvare il file" & vbCrLf & "(il file potrebbe essere utilizzato da un altro programma)", MsgBoxStyle.Exclamation)
+                End Try
             End If
         End With
     End Sub
