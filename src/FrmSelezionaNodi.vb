@@ -9,6 +9,21 @@ Public Class FrmSelezionaNodi
         TextBox_a.Focus()
     End Sub
 
+    ''' <summary>The table's step as a number, or Nothing once a message has said why it is not one.</summary>
+    Private Function PassoTabella(testo As String) As Double?
+        Dim s As String = Preprocessa(testo)
+        If s = "" Then
+            Msg1Preprocessore()
+            Return Nothing
+        End If
+        s = Valuta(s, "1")
+        If Errore_Parser > 0 Then
+            MsgBox("Errore di sintassi (parser) o errore nei dati", MsgBoxStyle.Exclamation)
+            Return Nothing
+        End If
+        Return CDbl(s)
+    End Function
+
     Private Sub PulsOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PulsOK.Click
         Dim s As String
         Dim a, b, c As Integer
@@ -19,30 +34,14 @@ Public Class FrmSelezionaNodi
             ' The step read from TextBox_e sets the matching tolerance. A row matches a node when
             ' it lies within half of |inc| of it.
             b = FrmTabellaEDOPrimoOrd.DataGridView1.Rows.Count
-            s = Preprocessa(FrmTabellaEDOPrimoOrd.TextBox_e.Text)
-            If s = "" Then
-                Msg1Preprocessore()
-                Exit Sub
-            End If
-            s = Valuta(s, "1")
-            If Errore_Parser > 0 Then
-                MsgBox("Errore di sintassi (parser) o errore nei dati", MsgBoxStyle.Exclamation)
-                Exit Sub
-            End If
-            inc = CDbl(s)
+            Dim passo As Double? = PassoTabella(FrmTabellaEDOPrimoOrd.TextBox_e.Text)
+            If passo Is Nothing Then Exit Sub
+            inc = passo.Value
         ElseIf tabella = 2 Then
             b = FrmTabellaEdoSecondoOrd.DataGridView1.Rows.Count
-            s = Preprocessa(FrmTabellaEdoSecondoOrd.TextBox_e.Text)
-            If s = "" Then
-                Msg1Preprocessore()
-                Exit Sub
-            End If
-            s = Valuta(s, "1")
-            If Errore_Parser > 0 Then
-                MsgBox("Errore di sintassi (parser) o errore nei dati", MsgBoxStyle.Exclamation)
-                Exit Sub
-            End If
-            inc = CDbl(s)
+            Dim passo As Double? = PassoTabella(FrmTabellaEdoSecondoOrd.TextBox_e.Text)
+            If passo Is Nothing Then Exit Sub
+            inc = passo.Value
         Else
             b = FrmGraficoDispersione.DataGridView1.Rows.Count
             inc = 0.01
