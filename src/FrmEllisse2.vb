@@ -193,9 +193,10 @@ Public Class FrmEllisse2
         ' Angolo teta
 
 
-        If Abs(bb) >= Abs(aa) Then
+        If Abs(dd) >= Abs(aa) Then
             ' This uses the row entry of larger size as divisor, to avoid dividing by a near-zero
-            ' value.
+            ' value: since aa·dd = bb², dd >= aa is the same as |bb| >= |aa|, and it still holds
+            ' when B = 0 and rounding leaves aa a tiny nonzero value.
             beta = 1
             If bb <> 0 Then
                 alfa = -aa / bb

@@ -142,6 +142,13 @@ Public Class ConicheTests
                    F.FrmEllisse2.PulsOK.PerformClick()
                    Assert.Equal("Non è un'ellisse, deve essere B^2-4AC<0", Messaggi(0))
                    Assert.Equal(3, F.FrmGrafico.ListBoxOggetti.Items.Count)
+
+                   ' 0,1x² + y² - 4 = 0: the major axis stays on x although rounding leaves λmin ≠ A.
+                   With F.FrmEllisse2
+                       .TextBoxA.Text = "0,1" : .TextBoxB.Text = "0" : .TextBoxC.Text = "1"
+                       .PulsOK.PerformClick()
+                       Assert.Equal("0", .TextBoxTeta.Text)
+                   End With
                End Sub)
     End Sub
 
