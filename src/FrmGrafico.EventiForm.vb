@@ -5,10 +5,11 @@ Partial Public Class FrmGrafico
 
 
     Private Sub PulsCancSel_Click(sender As Object, e As EventArgs) Handles PulsCancSel.Click, EliminaContextMenuItem.Click
-        ' With no plots only the canvas is cleared, and the list and grid are left untouched.
+        ' With no plots only the canvas is cleared, and the list and grid are left untouched. With
+        ' plots but none selected nothing is deleted.
         If cont_grafici = 0 Then
             cancella()
-        Else
+        ElseIf ListBoxOggetti.SelectedIndex > -1 Then
             Dim indice As Integer
             indice = ListBoxOggetti.SelectedIndex
 

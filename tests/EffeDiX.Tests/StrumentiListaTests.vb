@@ -243,6 +243,12 @@ Public Class StrumentiListaTests
                    Assert.StartsWith("x^2-3 CON x IN", CStr(g.ListBoxOggetti.Items(0)))
                    Assert.False(Tracciato(colore, 2, 2))
                    Assert.True(Tracciato(colore, 2, 1))
+                   ' With nothing selected "Elimina" deletes nothing.
+                   g.ListBoxOggetti.SelectedIndex = -1
+                   g.PulsCancSel.PerformClick()
+                   Assert.Equal(1, cont_grafici)
+                   Assert.Equal(1, g.ListBoxOggetti.Items.Count)
+                   Assert.True(Tracciato(colore, 2, 1))
                End Sub)
     End Sub
 
