@@ -355,9 +355,9 @@ Public Class FrmIntegraleDoppioParametrico
             If Mid(ss, 1, 1) = "-" Then num_cifre_intera -= 1
             ' For example, v = 0.0012345 with 4 digits gives an integer part "0" counted as 0
             ' digits, format "0.####", and the result 0,0012. When the integer digits equal
-            ' n_cifre_attendibili the format is "0." and the value is rounded to an integer.
+            ' n_cifre_attendibili (or more) the format is "0." and the value is rounded to an integer.
             num_cifre_dec = n_cifre_attendibili - num_cifre_intera
-            Dim s1_str As String = New String("#"c, num_cifre_dec)
+            Dim s1_str As String = New String("#"c, Math.Max(0, num_cifre_dec))
             formatta = Format(v, "0." + s1_str)
         Else
             formatta = s1

@@ -116,6 +116,10 @@ Public Class IntegraliTests
                        .TextBox_x1.Text = "0" : .TextBox_x2.Text = "2pi" : .TextBox1.Text = "cost" : .TextBox2.Text = "sint" : .TextBoxFunz.Text = "1" : .CheckBox1.Checked = False
                        .PulsOk.PerformClick()
                        Assert.Equal("3,14159", .TextBoxIntegrale.Text)
+                       ' 10⁷π has more integer digits than the six shown: it is rounded to an integer.
+                       .TextBoxFunz.Text = "10000000"
+                       .PulsOk.PerformClick()
+                       Assert.InRange(CDbl(.TextBoxIntegrale.Text), 10000000 * Math.PI - 10, 10000000 * Math.PI + 10)
                        Clic(.Label6)
                    End With
                    Assert.Equal("CURVA|COSt|SINt|0|0|2*PI", RigaOggetto(8, 6))
